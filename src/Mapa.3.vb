@@ -142,11 +142,9 @@ Partial Public Class Mapa
         End If
     End Sub
 
-    ''' <summary>
-    ''' Unlike its neighbours this does not tick CheckBox7; it only drops the CheckBox25 preset.
-    ''' </summary>
     Private Sub ComboBox7_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox7.SelectedIndexChanged
         If ComboBox7.Focused = True Then
+            CheckBox7.Checked = True
             CheckBox25.Checked = False
         End If
     End Sub
@@ -246,6 +244,12 @@ Partial Public Class Mapa
     Private Sub ComboBox21_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox21.SelectedIndexChanged
         If ComboBox21.Focused = True Then
             CheckBox21.Checked = True
+        End If
+    End Sub
+
+    Private Sub ComboBox30_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox30.SelectedIndexChanged
+        If ComboBox30.Focused = True Then
+            CheckBox30.Checked = True
         End If
     End Sub
 
@@ -894,4 +898,148 @@ Partial Public Class Mapa
         End If
     End Sub
 
+    ''' <summary>
+    ''' Reads the language code from LangSPPC and sets the captions. The "No" boxes and the paths in
+    ''' ComboBox30 are the same in every language.
+    ''' </summary>
+    Private Sub FunIdioma()
+        Idioma = 5
+        If System.IO.File.Exists(LangSPPC) Then
+            Dim sr As New System.IO.StreamReader(LangSPPC)
+            Idioma = sr.ReadLine()
+            sr.Close()
+        End If
+        If Idioma = 5 Then
+            GroupBox1.Text = "iGO8 y Primo"
+            GroupBox4.Text = "Configuración automática (iGO8 y Primo)"
+            CheckBox1.Text = "Nivel máximo de zoom en falso 2D"
+            CheckBox2.Text = "Proporción de profundidad del horizonte"
+            CheckBox3.Text = "Zoom máximo de control de carretera"
+            CheckBox4.Text = "Nivel máximo de inclinación en 3D"
+            CheckBox5.Text = "Nivel mínimo de zoom en 3D"
+            CheckBox6.Text = "Nivel máximo de zoom en 3D"
+            CheckBox7.Text = "Profundidad máxima en 3D"
+            CheckBox8.Text = "Escala del coche en 3D"
+            CheckBox9.Text = "Tamaño mínimo del coche en 3D"
+            CheckBox10.Text = "Tamaño máximo del coche en 3D"
+            CheckBox11.Text = "Tamaño múlt. del coche en 3D"
+            CheckBox12.Text = "Automático"
+            CheckBox12n.Text = "Manual"
+            CheckBox13.Text = "Zoom mínimo"
+            CheckBox14.Text = "Inclinación mínima"
+            CheckBox15.Text = "Rotación mínima"
+            CheckBox16.Text = "Nivel por defecto de inclinación"
+            CheckBox17.Text = "Factor de inclinación"
+            CheckBox18.Text = "Factor de rotación"
+            CheckBox19.Text = "Distancia a la que aparecen los POIs en 2D"
+            CheckBox20.Text = "Número máximo de globos o bocadillos"
+            CheckBox21.Text = "Visibilidad del radar "
+            CheckBox22.Text = "Sí"
+            CheckBox23.Text = "Sí"
+            CheckBox24.Text = "Sí"
+            CheckBox25.Text = "Ver más cielo"
+            CheckBox26.Text = "Modificar el tamaño de la flecha guía"
+            CheckBox27.Text = "Quitar la flecha de debajo del coche"
+            CheckBox28.Text = "Luna llena"
+            CheckBox29.Text = "Zoom inteligente (sólo Primo. Ver también ventana Vista)"
+            CheckBox30.Text = "Ruta para cambio de mapas (TeleAtlas, Navteq, Otro)"
+            CheckBox31.Text = "Sí"
+            CheckBox32.Text = "Cambiar los POIs también"
+            Label1.Text = "Modo nocturno (ver también la ventana Pantalla)"
+            Label2.Text = "Movimiento de rotación"
+            Label3.Text = "Edificios en 2D"
+            Label4.Text = "Etiquetas en los POIs"
+            Label5.Text = "Evitar crash provocado por los edificios en 3D"
+            Button2.Text = "Aceptar"
+            Me.Text = "Mapa"
+        End If
+        If Idioma = 0 Then
+            GroupBox1.Text = "iGO8 and Primo"
+            GroupBox4.Text = "Automatic setup (iGO8 and Primo)"
+            CheckBox1.Text = "Maximum zoom level in fake 2D"
+            CheckBox2.Text = "Horizon depth ratio"
+            CheckBox3.Text = "Maximum road control zoom"
+            CheckBox4.Text = "Maximum 3D tilt level"
+            CheckBox5.Text = "Minimum 3D zoom level"
+            CheckBox6.Text = "Maximum 3D zoom level"
+            CheckBox7.Text = "Maximum 3D depth"
+            CheckBox8.Text = "3D car scale"
+            CheckBox9.Text = "Minimum 3D car size"
+            CheckBox10.Text = "Maximum 3D car size"
+            CheckBox11.Text = "3D car size mult."
+            CheckBox12.Text = "Automatic"
+            CheckBox12n.Text = "Manual"
+            CheckBox13.Text = "Minimum zoom"
+            CheckBox14.Text = "Minimum tilt"
+            CheckBox15.Text = "Minimum rotation"
+            CheckBox16.Text = "Default tilt level"
+            CheckBox17.Text = "Tilt factor"
+            CheckBox18.Text = "Rotation factor"
+            CheckBox19.Text = "Distance at which POIs appear in 2D"
+            CheckBox20.Text = "Maximum number of balloons"
+            CheckBox21.Text = "Radar visibility"
+            CheckBox22.Text = "Yes"
+            CheckBox23.Text = "Yes"
+            CheckBox24.Text = "Yes"
+            CheckBox25.Text = "Show more sky"
+            CheckBox26.Text = "Change the size of the guidance arrow"
+            CheckBox27.Text = "Remove the arrow under the car"
+            CheckBox28.Text = "Full moon"
+            CheckBox29.Text = "Smart zoom (Primo only. See also the View window)"
+            CheckBox30.Text = "Path for map change (TeleAtlas, Navteq, Other)"
+            CheckBox31.Text = "Yes"
+            CheckBox32.Text = "Change the POIs too"
+            Label1.Text = "Night mode (see also the Display window)"
+            Label2.Text = "Rotation movement"
+            Label3.Text = "2D buildings"
+            Label4.Text = "POI labels"
+            Label5.Text = "Avoid crash caused by 3D buildings"
+            Button2.Text = "OK"
+            Me.Text = "Map"
+        End If
+        If Idioma = 1 Then
+            GroupBox1.Text = "iGO8 et Primo"
+            GroupBox4.Text = "Configuration automatique (iGO8 et Primo)"
+            CheckBox1.Text = "Niveau de zoom maximum en faux 2D"
+            CheckBox2.Text = "Proportion de profondeur de l'horizon"
+            CheckBox3.Text = "Zoom maximum de contrôle de route"
+            CheckBox4.Text = "Niveau d'inclinaison maximum en 3D"
+            CheckBox5.Text = "Niveau de zoom minimum en 3D"
+            CheckBox6.Text = "Niveau de zoom maximum en 3D"
+            CheckBox7.Text = "Profondeur maximum en 3D"
+            CheckBox8.Text = "Échelle de la voiture en 3D"
+            CheckBox9.Text = "Taille minimum de la voiture en 3D"
+            CheckBox10.Text = "Taille maximum de la voiture en 3D"
+            CheckBox11.Text = "Mult. taille de la voiture en 3D"
+            CheckBox12.Text = "Automatique"
+            CheckBox12n.Text = "Manuel"
+            CheckBox13.Text = "Zoom minimum"
+            CheckBox14.Text = "Inclinaison minimum"
+            CheckBox15.Text = "Rotation minimum"
+            CheckBox16.Text = "Niveau d'inclinaison par défaut"
+            CheckBox17.Text = "Facteur d'inclinaison"
+            CheckBox18.Text = "Facteur de rotation"
+            CheckBox19.Text = "Distance d'affichage des POIs en 2D"
+            CheckBox20.Text = "Nombre maximum de bulles"
+            CheckBox21.Text = "Visibilité du radar"
+            CheckBox22.Text = "Oui"
+            CheckBox23.Text = "Oui"
+            CheckBox24.Text = "Oui"
+            CheckBox25.Text = "Voir plus de ciel"
+            CheckBox26.Text = "Modifier la taille de la flèche de guidage"
+            CheckBox27.Text = "Enlever la flèche sous la voiture"
+            CheckBox28.Text = "Pleine lune"
+            CheckBox29.Text = "Zoom intelligent (Primo seulement. Voir aussi la fenêtre Voir)"
+            CheckBox30.Text = "Chemin pour changement de cartes (TeleAtlas, Navteq, Autre)"
+            CheckBox31.Text = "Oui"
+            CheckBox32.Text = "Changer aussi les POIs"
+            Label1.Text = "Mode nuit (voir aussi la fenêtre Ecran)"
+            Label2.Text = "Mouvement de rotation"
+            Label3.Text = "Bâtiments en 2D"
+            Label4.Text = "Étiquettes des POIs"
+            Label5.Text = "Éviter le crash provoqué par les bâtiments 3D"
+            Button2.Text = "OK"
+            Me.Text = "Map"
+        End If
+    End Sub
 End Class

@@ -71,10 +71,10 @@ Public Class Navegacion
             End If
 
             'Mantener posicion en carretera
-            Posicion = InStr(Linea, "gps_pos_to_road=", 1)
+            Posicion = InStr(Linea, "gps_pos_to_road=", CompareMethod.Text)
             If Posicion <> 0 Then
 
-                Posicion1 = InStr(Linea, "gps_pos_to_road=""", 1)
+                Posicion1 = InStr(Linea, "gps_pos_to_road=""", CompareMethod.Text)
                 If Posicion1 <> 0 Then
                     ' +17 is the length of gps_pos_to_road=" so the value starts at its first
                     ' character. The next line cuts at the last quote. For example,
@@ -105,10 +105,10 @@ Public Class Navegacion
             End If
 
             'Mostrar nombre de la ciudad por la que se pasa
-            Posicion = InStr(Linea, "show_current_city=", 1)
+            Posicion = InStr(Linea, "show_current_city=", CompareMethod.Text)
             If Posicion <> 0 Then
 
-                Posicion1 = InStr(Linea, "show_current_city=""", 1)
+                Posicion1 = InStr(Linea, "show_current_city=""", CompareMethod.Text)
                 If Posicion1 <> 0 Then
                     Linea = Mid(Linea, InStrRev(Linea, "show_current_city=""", , 1) + 19)
                     Linea = Mid(Linea, 1, InStrRev(Linea, """", , 1) - 1)
@@ -134,10 +134,10 @@ Public Class Navegacion
             End If
 
             'Países que se cruzan
-            Posicion = InStr(Linea, "show_countrychange=", 1)
+            Posicion = InStr(Linea, "show_countrychange=", CompareMethod.Text)
             If Posicion <> 0 Then
 
-                Posicion1 = InStr(Linea, "show_countrychange=""", 1)
+                Posicion1 = InStr(Linea, "show_countrychange=""", CompareMethod.Text)
                 If Posicion1 <> 0 Then
                     Linea = Mid(Linea, InStrRev(Linea, "show_countrychange=""", , 1) + 20)
                     Linea = Mid(Linea, 1, InStrRev(Linea, """", , 1) - 1)
@@ -163,7 +163,7 @@ Public Class Navegacion
             End If
 
             'Rutas automáticas en itinerario alternativo
-            Posicion = InStr(Linea, "autoreplan_action=", 1)
+            Posicion = InStr(Linea, "autoreplan_action=", CompareMethod.Text)
             If Posicion <> 0 Then
 
                 ' +19 skips the key and one more character, the opening quote. This key has no
@@ -191,10 +191,10 @@ Public Class Navegacion
             End If
 
             'Indicador de tiempo en el tunel
-            Posicion = InStr(Linea, "use_duration_for_tunnel=", 1)
+            Posicion = InStr(Linea, "use_duration_for_tunnel=", CompareMethod.Text)
             If Posicion <> 0 Then
 
-                Posicion1 = InStr(Linea, "use_duration_for_tunnel=""", 1)
+                Posicion1 = InStr(Linea, "use_duration_for_tunnel=""", CompareMethod.Text)
                 If Posicion1 <> 0 Then
                     Linea = Mid(Linea, InStrRev(Linea, "use_duration_for_tunnel=""", , 1) + 25)
                     Linea = Mid(Linea, 1, InStrRev(Linea, """", , 1) - 1)
@@ -216,7 +216,7 @@ Public Class Navegacion
                             Continue Do
                         End If
 
-                        Posicion2 = InStr(Linea, "stop_at_tunnel_end=", 1)
+                        Posicion2 = InStr(Linea, "stop_at_tunnel_end=", CompareMethod.Text)
                         If Posicion2 <> 0 Then
                             ' Everything after '=' is kept, which is why both 1 and "1" are
                             ' accepted just below.
@@ -252,10 +252,10 @@ Public Class Navegacion
             End If
 
             'Mostrar nombre de la ciudad cuando faltan
-            Posicion = InStr(Linea, "show_city_in_next_street=", 1)
+            Posicion = InStr(Linea, "show_city_in_next_street=", CompareMethod.Text)
             If Posicion <> 0 Then
 
-                Posicion1 = InStr(Linea, "show_city_in_next_street=""", 1)
+                Posicion1 = InStr(Linea, "show_city_in_next_street=""", CompareMethod.Text)
                 If Posicion1 <> 0 Then
                     Linea = Mid(Linea, InStrRev(Linea, "show_city_in_next_street=""", , 1) + 26)
                     Linea = Mid(Linea, 1, InStrRev(Linea, """", , 1) - 1)
@@ -275,9 +275,9 @@ Public Class Navegacion
                         Continue Do
                     End If
 
-                    Posicion2 = InStr(Linea, "show_city_in_next_street_distance=", 1)
+                    Posicion2 = InStr(Linea, "show_city_in_next_street_distance=", CompareMethod.Text)
                     If Posicion2 <> 0 Then
-                        Posicion1 = InStr(Linea, "show_city_in_next_street_distance=""", 1)
+                        Posicion1 = InStr(Linea, "show_city_in_next_street_distance=""", CompareMethod.Text)
                         If Posicion1 <> 0 Then
                             ' +35 is the length of show_city_in_next_street_distance=" so the
                             ' value starts right after the opening quote.
@@ -332,10 +332,10 @@ Sin_Fichero:
             End If
 
             'Todos los paneles informativos azules
-            Posicion = InStr(Linea, "signpost_coloring=", 1)
+            Posicion = InStr(Linea, "signpost_coloring=", CompareMethod.Text)
             If Posicion <> 0 Then
 
-                Posicion1 = InStr(Linea, "signpost_coloring=""", 1)
+                Posicion1 = InStr(Linea, "signpost_coloring=""", CompareMethod.Text)
                 If Posicion1 <> 0 Then
                     Linea = Mid(Linea, InStrRev(Linea, "signpost_coloring=""", , 1) + 19)
                     Linea = Mid(Linea, 1, InStrRev(Linea, """", , 1) - 1)
@@ -364,10 +364,10 @@ Sin_Fichero:
             End If
 
             'Mostrar información de carriles
-            Posicion = InStr(Linea, "text_guidance=", 1)
+            Posicion = InStr(Linea, "text_guidance=", CompareMethod.Text)
             If Posicion <> 0 Then
 
-                Posicion1 = InStr(Linea, "text_guidance=""", 1)
+                Posicion1 = InStr(Linea, "text_guidance=""", CompareMethod.Text)
                 If Posicion1 <> 0 Then
                     Linea = Mid(Linea, InStrRev(Linea, "text_guidance=""", , 1) + 15)
                     Linea = Mid(Linea, 1, InStrRev(Linea, """", , 1) - 1)
@@ -393,10 +393,10 @@ Sin_Fichero:
             End If
 
             'Oscurecer carteles noche
-            Posicion = InStr(Linea, "signpost_nightshading=", 1)
+            Posicion = InStr(Linea, "signpost_nightshading=", CompareMethod.Text)
             If Posicion <> 0 Then
 
-                Posicion1 = InStr(Linea, "signpost_nightshading=""", 1)
+                Posicion1 = InStr(Linea, "signpost_nightshading=""", CompareMethod.Text)
                 If Posicion1 <> 0 Then
                     Linea = Mid(Linea, InStrRev(Linea, "signpost_nightshading=""", , 1) + 23)
                     Linea = Mid(Linea, 1, InStrRev(Linea, """", , 1) - 1)
@@ -434,7 +434,7 @@ Sin_Fichero1:
         ' other sections with keys of the same name. If the header is never found, the reader is
         ' at end of file and the next loop does not run.
         Do While Not Linea Is Nothing
-            Posicion = InStr(Linea, "[smartzoom]", 1)
+            Posicion = InStr(Linea, "[smartzoom]", CompareMethod.Text)
             If Posicion <> 0 Then Exit Do
             Linea = Sr1.ReadLine
         Loop
@@ -443,7 +443,7 @@ Sin_Fichero1:
         Do While Not Linea Is Nothing
             ' Any line containing '[' anywhere ends the section, not only a line that starts with
             ' one.
-            Posicion2 = InStr(Linea, "[", 1)
+            Posicion2 = InStr(Linea, "[", CompareMethod.Text)
             If Posicion2 <> 0 Then Exit Do
 
             Linea1 = Mid(Linea, 1, InStrRev(Linea, ";", , 1) + 0)
@@ -453,10 +453,10 @@ Sin_Fichero1:
             End If
 
             'Visión General Automática
-            Posicion = InStr(Linea, "overview=", 1)
+            Posicion = InStr(Linea, "overview=", CompareMethod.Text)
             If Posicion <> 0 Then
 
-                Posicion1 = InStr(Linea, "overview=""", 1)
+                Posicion1 = InStr(Linea, "overview=""", CompareMethod.Text)
                 If Posicion1 <> 0 Then
                     ' +10 is the length of overview=" and the next line drops the closing quote.
                     ' For example, overview="0" gives 0.
@@ -483,14 +483,14 @@ Sin_Fichero1:
 
         Linea = Tr1.ReadLine
         Do While Not Linea Is Nothing
-            Posicion = InStr(Linea, "[smartzoom]", 1)
+            Posicion = InStr(Linea, "[smartzoom]", CompareMethod.Text)
             If Posicion <> 0 Then Exit Do
             Linea = Tr1.ReadLine
         Loop
 
         Linea = Tr1.ReadLine
         Do While Not Linea Is Nothing
-            Posicion2 = InStr(Linea, "[", 1)
+            Posicion2 = InStr(Linea, "[", CompareMethod.Text)
             If Posicion2 <> 0 Then Exit Do
 
             Linea1 = Mid(Linea, 1, InStrRev(Linea, ";", , 1) + 0)
@@ -500,10 +500,10 @@ Sin_Fichero1:
             End If
 
             'Ampliar Carretera
-            Posicion = InStr(Linea, "maxzoom=", 1)
+            Posicion = InStr(Linea, "maxzoom=", CompareMethod.Text)
             If Posicion <> 0 Then
 
-                Posicion1 = InStr(Linea, "maxzoom=""", 1)
+                Posicion1 = InStr(Linea, "maxzoom=""", CompareMethod.Text)
                 If Posicion1 <> 0 Then
                     Linea = Mid(Linea, InStrRev(Linea, "maxzoom=""", , 1) + 9)
                     Linea = Mid(Linea, 1, InStrRev(Linea, """", , 1) - 1)
@@ -526,14 +526,14 @@ Sin_Fichero1:
 
         Linea = Ur1.ReadLine
         Do While Not Linea Is Nothing
-            Posicion = InStr(Linea, "[smartzoom]", 1)
+            Posicion = InStr(Linea, "[smartzoom]", CompareMethod.Text)
             If Posicion <> 0 Then Exit Do
             Linea = Ur1.ReadLine
         Loop
 
         Linea = Ur1.ReadLine
         Do While Not Linea Is Nothing
-            Posicion2 = InStr(Linea, "[", 1)
+            Posicion2 = InStr(Linea, "[", CompareMethod.Text)
             If Posicion2 <> 0 Then Exit Do
 
             Linea1 = Mid(Linea, 1, InStrRev(Linea, ";", , 1) + 0)
@@ -543,10 +543,10 @@ Sin_Fichero1:
             End If
 
             'Ampliar Carretera
-            Posicion = InStr(Linea, "minzoom=", 1)
+            Posicion = InStr(Linea, "minzoom=", CompareMethod.Text)
             If Posicion <> 0 Then
 
-                Posicion1 = InStr(Linea, "minzoom=""", 1)
+                Posicion1 = InStr(Linea, "minzoom=""", CompareMethod.Text)
                 If Posicion1 <> 0 Then
                     Linea = Mid(Linea, InStrRev(Linea, "minzoom=""", , 1) + 9)
                     Linea = Mid(Linea, 1, InStrRev(Linea, """", , 1) - 1)
@@ -688,9 +688,9 @@ Sin_Fichero1:
                 Sw.Flush()
             Else
                 'no quiere tocar nada o se ha dejado el rutrabajo vacio    
-                Posicion = InStr(rutsys, "gps_pos_to_road=", 1)
+                Posicion = InStr(rutsys, "gps_pos_to_road=", CompareMethod.Text)
                 If Posicion <> 0 Then
-                    Posicion = InStr(rutsys, ";gps_pos_to_road=", 1)
+                    Posicion = InStr(rutsys, ";gps_pos_to_road=", CompareMethod.Text)
                     If Posicion = 0 Then
                         Sw.WriteLine(";gps_pos_to_road=""0""")
                         Sw.Flush()
@@ -709,9 +709,9 @@ Sin_Fichero1:
                 Sw.Flush()
             Else
                 'no quiere tocar nada o se ha dejado el rutrabajo vacio    
-                Posicion = InStr(rutsys, "show_current_city=", 1)
+                Posicion = InStr(rutsys, "show_current_city=", CompareMethod.Text)
                 If Posicion <> 0 Then
-                    Posicion = InStr(rutsys, ";show_current_city=", 1)
+                    Posicion = InStr(rutsys, ";show_current_city=", CompareMethod.Text)
                     If Posicion = 0 Then
                         Sw.WriteLine(";show_current_city=""0""")
                         Sw.Flush()
@@ -730,9 +730,9 @@ Sin_Fichero1:
                 Sw.Flush()
             Else
                 'no quiere tocar nada o se ha dejado el rutrabajo vacio    
-                Posicion = InStr(rutsys, "show_countrychange=", 1)
+                Posicion = InStr(rutsys, "show_countrychange=", CompareMethod.Text)
                 If Posicion <> 0 Then
-                    Posicion = InStr(rutsys, ";show_countrychange=", 1)
+                    Posicion = InStr(rutsys, ";show_countrychange=", CompareMethod.Text)
                     If Posicion = 0 Then
                         Sw.WriteLine(";show_countrychange=""0""")
                         Sw.Flush()
@@ -751,9 +751,9 @@ Sin_Fichero1:
                 Sw.Flush()
             Else
                 'no quiere tocar nada o se ha dejado el rutrabajo vacio    
-                Posicion = InStr(rutsys, "autoreplan_action=", 1)
+                Posicion = InStr(rutsys, "autoreplan_action=", CompareMethod.Text)
                 If Posicion <> 0 Then
-                    Posicion = InStr(rutsys, ";autoreplan_action=", 1)
+                    Posicion = InStr(rutsys, ";autoreplan_action=", CompareMethod.Text)
                     If Posicion = 0 Then
                         Sw.WriteLine(";autoreplan_action=""OFF""")
                         Sw.Flush()
@@ -780,9 +780,9 @@ Sin_Fichero1:
                 Sw1.Flush()
             Else
                 'no quiere tocar nada o se ha dejado el rutrabajo vacio    
-                Posicion = InStr(rutsys, "use_duration_for_tunnel=", 1)
+                Posicion = InStr(rutsys, "use_duration_for_tunnel=", CompareMethod.Text)
                 If Posicion <> 0 Then
-                    Posicion = InStr(rutsys, ";use_duration_for_tunnel=", 1)
+                    Posicion = InStr(rutsys, ";use_duration_for_tunnel=", CompareMethod.Text)
                     If Posicion = 0 Then
                         Sw.WriteLine(";use_duration_for_tunnel=""0""")
                         Sw.WriteLine(";stop_at_tunnel_end=""0""")
@@ -805,9 +805,9 @@ Sin_Fichero1:
             Sw.Flush()
         Else
             'no quiere tocar nada o se ha dejado el rutrabajo vacio    
-            Posicion = InStr(rutsys, "show_city_in_next_street=", 1)
+            Posicion = InStr(rutsys, "show_city_in_next_street=", CompareMethod.Text)
             If Posicion <> 0 Then
-                Posicion = InStr(rutsys, ";show_city_in_next_street=", 1)
+                Posicion = InStr(rutsys, ";show_city_in_next_street=", CompareMethod.Text)
                 If Posicion = 0 Then
                     Sw.WriteLine(";show_city_in_next_street=""1""")
                     Sw.WriteLine(";show_city_in_next_street_distance=""" & ComboBox6.Text & """")
@@ -826,9 +826,9 @@ Sin_Fichero1:
                 Sw1.Flush()
             Else
                 'no quiere tocar nada o se ha dejado el rutrabajo vacio    
-                Posicion = InStr(rutsys, "signpost_coloring=", 1)
+                Posicion = InStr(rutsys, "signpost_coloring=", CompareMethod.Text)
                 If Posicion <> 0 Then
-                    Posicion = InStr(rutsys, ";signpost_coloring=", 1)
+                    Posicion = InStr(rutsys, ";signpost_coloring=", CompareMethod.Text)
                     If Posicion = 0 Then
                         Sw1.WriteLine(";signpost_coloring=""0""")
                         Sw1.Flush()
@@ -847,9 +847,9 @@ Sin_Fichero1:
                 Sw1.Flush()
             Else
                 'no quiere tocar nada o se ha dejado el rutrabajo vacio    
-                Posicion = InStr(rutsys, "text_guidance=", 1)
+                Posicion = InStr(rutsys, "text_guidance=", CompareMethod.Text)
                 If Posicion <> 0 Then
-                    Posicion = InStr(rutsys, ";text_guidance=", 1)
+                    Posicion = InStr(rutsys, ";text_guidance=", CompareMethod.Text)
                     If Posicion = 0 Then
                         Sw1.WriteLine(";text_guidance=""0""")
                         Sw1.Flush()
@@ -868,9 +868,9 @@ Sin_Fichero1:
                 Sw1.Flush()
             Else
                 'no quiere tocar nada o se ha dejado el rutrabajo vacio    
-                Posicion = InStr(rutsys, "signpost_nightshading=", 1)
+                Posicion = InStr(rutsys, "signpost_nightshading=", CompareMethod.Text)
                 If Posicion <> 0 Then
-                    Posicion = InStr(rutsys, ";signpost_nightshading=", 1)
+                    Posicion = InStr(rutsys, ";signpost_nightshading=", CompareMethod.Text)
                     If Posicion = 0 Then
                         Sw1.WriteLine(";signpost_nightshading=""0""")
                         Sw1.Flush()
@@ -890,9 +890,9 @@ Sin_Fichero1:
                 Sw2.Flush()
             Else
                 'no quiere tocar nada o se ha dejado el rutrabajo vacio    
-                Posicion = InStr(rutsys, "overview=", 1)
+                Posicion = InStr(rutsys, "overview=", CompareMethod.Text)
                 If Posicion <> 0 Then
-                    Posicion = InStr(rutsys, ";overview=", 1)
+                    Posicion = InStr(rutsys, ";overview=", CompareMethod.Text)
                     If Posicion = 0 Then
                         Sw2.WriteLine(";overview=""0""")
                         Sw2.Flush()
@@ -908,9 +908,9 @@ Sin_Fichero1:
             Sw2.Flush()
         Else
             'no quiere tocar nada o se ha dejado el rutrabajo vacio    
-            Posicion = InStr(rutsys, "maxzoom=", 1)
+            Posicion = InStr(rutsys, "maxzoom=", CompareMethod.Text)
             If Posicion <> 0 Then
-                Posicion = InStr(rutsys, ";maxzoom=", 1)
+                Posicion = InStr(rutsys, ";maxzoom=", CompareMethod.Text)
                 If Posicion = 0 Then
                     Sw2.WriteLine(";maxzoom=""0""")
                     Sw2.Flush()
@@ -923,9 +923,9 @@ Sin_Fichero1:
             Sw2.Flush()
         Else
             'no quiere tocar nada o se ha dejado el rutrabajo vacio    
-            Posicion = InStr(rutsys, "minzoom=", 1)
+            Posicion = InStr(rutsys, "minzoom=", CompareMethod.Text)
             If Posicion <> 0 Then
-                Posicion = InStr(rutsys, ";minzoom=", 1)
+                Posicion = InStr(rutsys, ";minzoom=", CompareMethod.Text)
                 If Posicion = 0 Then
                     Sw2.WriteLine(";minzoom=""0""")
                     Sw2.Flush()

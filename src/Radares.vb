@@ -2056,7 +2056,15 @@ alli:
     ''' and set both tolerances to 100, then tells the user which settings were changed.
     ''' </summary>
     Private Sub FuncionEspecial2()
-        If CheckBox11.Checked = True Then
+        AvisosAutomaticos(CheckBox11.Checked, Idioma)
+    End Sub
+    ''' <summary>
+    ''' The work of FuncionEspecial2, shared with Radares31, whose automatic option does the same.
+    ''' </summary>
+    Friend Shared Sub AvisosAutomaticos(ByVal automatica As Boolean, ByVal Idioma As String)
+        If automatica = True Then
+            Dim Posicion As Integer
+            Dim Linea As String
             Dim contador2 As Integer
             Dim rudrabajo As String = Path.GetTempPath & "sysconfigurator\warning.tmp"
             Dim rudademporal As String = Path.GetTempPath & "sysconfigurator\warning2.tmp"

@@ -94,6 +94,14 @@ Partial Public Class Radares31
 	End Sub
 
 	''' <summary>
+	''' Runs only with automatic setup: warning.tmp turns on speedcam_warning and is_spoken and sets
+	''' both tolerances to 100, as in Radares, and the user is told.
+	''' </summary>
+	Private Sub FuncionEspecial2()
+		Radares.AvisosAutomaticos(CheckBox11.Checked, Idioma)
+	End Sub
+
+	''' <summary>
 	''' Fills in the texts and list items in the language read from the first line of LangTELRANIX.
 	''' Items.Add only ever appends, so calling this twice on the same form duplicates every list.
 	''' </summary>

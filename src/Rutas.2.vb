@@ -7,13 +7,13 @@ Partial Public Class Rutas
     ''' Path of a file whose first line holds the language code. FunIdioma defaults to Spanish (5)
     ''' when the file does not exist.
     ''' </summary>
-    Public LangSPPC As String
+    Public LangSPPC As String = System.IO.Path.GetTempPath + "LangSPPC.tmp"
     ''' <summary>
     ''' Kept as a String but compared with the numbers 5, 0 and 1, so it is converted to a number at
     ''' each comparison. 5 is Spanish, 0 is English and 1 is French. With any other value no labels
     ''' are changed and no empty-path prompt is shown.
     ''' </summary>
-    Public Idioma As String
+    Public Idioma As String = 5
 
     Friend WithEvents Label10 As System.Windows.Forms.Label
     Friend WithEvents Label8 As System.Windows.Forms.Label
@@ -21,6 +21,7 @@ Partial Public Class Rutas
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents Button1 As System.Windows.Forms.Button
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents Label12 As System.Windows.Forms.Label
     Friend WithEvents Label14 As System.Windows.Forms.Label

@@ -9,10 +9,10 @@ Partial Public Class Rutas
     ''' </summary>
     Dim Linea As String
     ''' <summary>
-    ''' Candidate configuration file paths. Load reads rusystxt when both exist.
+    ''' Candidate configuration file paths. Load reads rutrabajo when both exist.
     ''' </summary>
-    Dim rutrabajo As String
-    Dim rusystxt As String
+    Dim rutrabajo As String = System.IO.Path.GetTempPath + "sysconfigurator\folders.tmp"
+    Dim rusystxt As String = System.IO.Path.GetTempPath + "sysconfigurator\sys.tmp"
     ''' <summary>
     ''' Posicion holds the key match. Posicion1 holds the alternate quoted form in the
     ''' as_secondary_root and buildings passes.
@@ -36,6 +36,10 @@ Partial Public Class Rutas
     Friend WithEvents ComboBox11 As System.Windows.Forms.ComboBox
     Friend WithEvents ComboBox9 As System.Windows.Forms.ComboBox
 
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
     ''' <summary>
     ''' Fills the form from the configuration file. Each key gets its own full pass over the file,
     ''' so the last non-comment line holding the key sets the control. Keys missing from the file
@@ -53,9 +57,9 @@ Partial Public Class Rutas
         Dim nom As String
         Dim nom1 As String
 
-        If System.IO.File.Exists(rutrabajo) Then nom1 = rutrabajo
-        ' Checked second, so when both files exist this one is read.
         If System.IO.File.Exists(rusystxt) Then nom1 = rusystxt
+        ' Checked second, so when both files exist the dialog's own fragment is read.
+        If System.IO.File.Exists(rutrabajo) Then nom1 = rutrabajo
         ' nom1 is still Nothing when neither file exists. Nothing compares equal to "" in Visual
         ' Basic, so the form keeps its defaults.
         If nom1 = "" Then

@@ -61,9 +61,9 @@ Public Class _3D
             ' settings contain the key and contain no ";key=" anywhere. The search runs over the
             ' whole text, so a single commented copy anywhere suppresses it, even if a live line
             ' exists too.
-            Posicion = InStr(rusystxtlectura, "fade_distance_for_car=", 1)
+            Posicion = InStr(rusystxtlectura, "fade_distance_for_car=", CompareMethod.Text)
             If Posicion <> 0 Then
-                Posicion = InStr(rusystxtlectura, ";fade_distance_for_car=", 1)
+                Posicion = InStr(rusystxtlectura, ";fade_distance_for_car=", CompareMethod.Text)
                 If Posicion = 0 Then
                     rwrutrabajo.WriteLine(";fade_distance_for_car=" & Chr(34) & ComboBox9.Text & Chr(34))
                     rwrutrabajo.Flush()
@@ -75,9 +75,9 @@ Public Class _3D
             rwrutrabajo.WriteLine("fade_distance_for_guidance_arrow=" & Chr(34) & ComboBox10.Text & Chr(34))
             rwrutrabajo.Flush()
         Else
-            Posicion = InStr(rusystxtlectura, "fade_distance_for_guidance_arrow=", 1)
+            Posicion = InStr(rusystxtlectura, "fade_distance_for_guidance_arrow=", CompareMethod.Text)
             If Posicion <> 0 Then
-                Posicion = InStr(rusystxtlectura, ";fade_distance_for_guidance_arrow=", 1)
+                Posicion = InStr(rusystxtlectura, ";fade_distance_for_guidance_arrow=", CompareMethod.Text)
                 If Posicion = 0 Then
                     rwrutrabajo.WriteLine(";fade_distance_for_guidance_arrow=" & Chr(34) & ComboBox10.Text & Chr(34))
                     rwrutrabajo.Flush()
@@ -94,9 +94,9 @@ Public Class _3D
             rwrutrabajo.WriteLine("fade_overlap_tolerance=" & Chr(34) & "0" & Chr(34))
             rwrutrabajo.Flush()
         Else
-            Posicion = InStr(rusystxtlectura, "fade_overlap_tolerance=", 1)
+            Posicion = InStr(rusystxtlectura, "fade_overlap_tolerance=", CompareMethod.Text)
             If Posicion <> 0 Then
-                Posicion = InStr(rusystxtlectura, ";fade_overlap_tolerance=", 1)
+                Posicion = InStr(rusystxtlectura, ";fade_overlap_tolerance=", CompareMethod.Text)
                 If Posicion = 0 Then
                     rwrutrabajo.WriteLine(";fade_overlap_tolerance=" & Chr(34) & "0" & Chr(34))
                     rwrutrabajo.Flush()
@@ -111,9 +111,9 @@ Public Class _3D
             rwrutrabajo.WriteLine("show_guidance_strip=" & Chr(34) & "0" & Chr(34))
             rwrutrabajo.Flush()
         Else
-            Posicion = InStr(rusystxtlectura, "show_guidance_strip=", 1)
+            Posicion = InStr(rusystxtlectura, "show_guidance_strip=", CompareMethod.Text)
             If Posicion <> 0 Then
-                Posicion = InStr(rusystxtlectura, ";show_guidance_strip=", 1)
+                Posicion = InStr(rusystxtlectura, ";show_guidance_strip=", CompareMethod.Text)
                 If Posicion = 0 Then
                     rwrutrabajo.WriteLine(";show_guidance_strip=" & Chr(34) & "0" & Chr(34))
                     rwrutrabajo.Flush()
@@ -128,9 +128,9 @@ Public Class _3D
             rwrutrabajo.WriteLine("show_guidance_arrows=" & Chr(34) & "0" & Chr(34))
             rwrutrabajo.Flush()
         Else
-            Posicion = InStr(rusystxtlectura, "show_guidance_arrows=", 1)
+            Posicion = InStr(rusystxtlectura, "show_guidance_arrows=", CompareMethod.Text)
             If Posicion <> 0 Then
-                Posicion = InStr(rusystxtlectura, ";show_guidance_arrows=", 1)
+                Posicion = InStr(rusystxtlectura, ";show_guidance_arrows=", CompareMethod.Text)
                 If Posicion = 0 Then
                     rwrutrabajo.WriteLine(";show_guidance_arrows=" & Chr(34) & "0" & Chr(34))
                     rwrutrabajo.Flush()
@@ -145,9 +145,9 @@ Public Class _3D
             rwrutrabajo.WriteLine("use_all_building_textures=" & Chr(34) & "0" & Chr(34))
             rwrutrabajo.Flush()
         Else
-            Posicion = InStr(rusystxtlectura, "use_all_building_textures=", 1)
+            Posicion = InStr(rusystxtlectura, "use_all_building_textures=", CompareMethod.Text)
             If Posicion <> 0 Then
-                Posicion = InStr(rusystxtlectura, ";use_all_building_textures=", 1)
+                Posicion = InStr(rusystxtlectura, ";use_all_building_textures=", CompareMethod.Text)
                 If Posicion = 0 Then
                     rwrutrabajo.WriteLine(";use_all_building_textures=" & Chr(34) & "0" & Chr(34))
                     rwrutrabajo.Flush()
@@ -159,9 +159,9 @@ Public Class _3D
             rwrutrabajo.WriteLine("guidancestrip_stretch=" & Chr(34) & ComboBox5.Text & Chr(34))
             rwrutrabajo.Flush()
         Else
-            Posicion = InStr(rusystxtlectura, "guidancestrip_stretch=", 1)
+            Posicion = InStr(rusystxtlectura, "guidancestrip_stretch=", CompareMethod.Text)
             If Posicion <> 0 Then
-                Posicion = InStr(rusystxtlectura, ";guidancestrip_stretch=", 1)
+                Posicion = InStr(rusystxtlectura, ";guidancestrip_stretch=", CompareMethod.Text)
                 If Posicion = 0 Then
                     rwrutrabajo.WriteLine(";guidancestrip_stretch=" & Chr(34) & ComboBox5.Text & Chr(34))
                     rwrutrabajo.Flush()
@@ -175,9 +175,9 @@ Public Class _3D
             rwrutrabajo.WriteLine("guidancearrow_zoomfactor=" & Chr(34) & ComboBox6.Text & Chr(34))
             rwrutrabajo.Flush()
         Else
-            Posicion = InStr(rusystxtlectura, "guidancearrow_zoomfactor=", 1)
+            Posicion = InStr(rusystxtlectura, "guidancearrow_zoomfactor=", CompareMethod.Text)
             If Posicion <> 0 Then
-                Posicion = InStr(rusystxtlectura, ";guidancearrow_zoomfactor=", 1)
+                Posicion = InStr(rusystxtlectura, ";guidancearrow_zoomfactor=", CompareMethod.Text)
                 If Posicion = 0 Then
                     rwrutrabajo.WriteLine(";guidancearrow_zoomfactor=" & Chr(34) & ComboBox6.Text & Chr(34))
                     rwrutrabajo.Flush()
@@ -190,9 +190,9 @@ Public Class _3D
             rwrutrabajo.WriteLine("guidancearrow_first_alpha=" & Chr(34) & ComboBox7.Text & Chr(34))
             rwrutrabajo.Flush()
         Else
-            Posicion = InStr(rusystxtlectura, "guidancearrow_first_alpha=", 1)
+            Posicion = InStr(rusystxtlectura, "guidancearrow_first_alpha=", CompareMethod.Text)
             If Posicion <> 0 Then
-                Posicion = InStr(rusystxtlectura, ";guidancearrow_first_alpha=", 1)
+                Posicion = InStr(rusystxtlectura, ";guidancearrow_first_alpha=", CompareMethod.Text)
                 If Posicion = 0 Then
                     rwrutrabajo.WriteLine(";guidancearrow_first_alpha=" & Chr(34) & ComboBox7.Text & Chr(34))
                     rwrutrabajo.Flush()
@@ -205,9 +205,9 @@ Public Class _3D
             rwrutrabajo.WriteLine("guidancearrow_second_alpha=" & Chr(34) & ComboBox8.Text & Chr(34))
             rwrutrabajo.Flush()
         Else
-            Posicion = InStr(rusystxtlectura, "guidancearrow_second_alpha=", 1)
+            Posicion = InStr(rusystxtlectura, "guidancearrow_second_alpha=", CompareMethod.Text)
             If Posicion <> 0 Then
-                Posicion = InStr(rusystxtlectura, ";guidancearrow_second_alpha=", 1)
+                Posicion = InStr(rusystxtlectura, ";guidancearrow_second_alpha=", CompareMethod.Text)
                 If Posicion = 0 Then
                     rwrutrabajo.WriteLine(";guidancearrow_second_alpha=" & Chr(34) & ComboBox8.Text & Chr(34))
                     rwrutrabajo.Flush()
@@ -223,9 +223,9 @@ Public Class _3D
             rwrutrabajo.WriteLine("render_buildings_as_shapes=" & Chr(34) & "0" & Chr(34))
             rwrutrabajo.Flush()
         Else
-            Posicion = InStr(rusystxtlectura, "render_buildings_as_shapes=", 1)
+            Posicion = InStr(rusystxtlectura, "render_buildings_as_shapes=", CompareMethod.Text)
             If Posicion <> 0 Then
-                Posicion = InStr(rusystxtlectura, ";render_buildings_as_shapes=", 1)
+                Posicion = InStr(rusystxtlectura, ";render_buildings_as_shapes=", CompareMethod.Text)
                 If Posicion = 0 Then
                     rwrutrabajo.WriteLine(";render_buildings_as_shapes=" & Chr(34) & "0" & Chr(34))
                     rwrutrabajo.Flush()
@@ -237,9 +237,9 @@ Public Class _3D
             rwrutrabajo.WriteLine("max_pois_on_horizont=" & Chr(34) & ComboBox1.Text & Chr(34))
             rwrutrabajo.Flush()
         Else
-            Posicion = InStr(rusystxtlectura, "max_pois_on_horizont=", 1)
+            Posicion = InStr(rusystxtlectura, "max_pois_on_horizont=", CompareMethod.Text)
             If Posicion <> 0 Then
-                Posicion = InStr(rusystxtlectura, ";max_pois_on_horizont=", 1)
+                Posicion = InStr(rusystxtlectura, ";max_pois_on_horizont=", CompareMethod.Text)
                 If Posicion = 0 Then
                     rwrutrabajo.WriteLine(";max_pois_on_horizont=" & Chr(34) & ComboBox1.Text & Chr(34))
                     rwrutrabajo.Flush()
@@ -251,9 +251,9 @@ Public Class _3D
             rwrutrabajo.WriteLine("max_pois=" & Chr(34) & ComboBox2.Text & Chr(34))
             rwrutrabajo.Flush()
         Else
-            Posicion = InStr(rusystxtlectura, "max_pois=", 1)
+            Posicion = InStr(rusystxtlectura, "max_pois=", CompareMethod.Text)
             If Posicion <> 0 Then
-                Posicion = InStr(rusystxtlectura, ";max_pois=", 1)
+                Posicion = InStr(rusystxtlectura, ";max_pois=", CompareMethod.Text)
                 If Posicion = 0 Then
                     rwrutrabajo.WriteLine(";max_pois=" & Chr(34) & ComboBox2.Text & Chr(34))
                     rwrutrabajo.Flush()
@@ -265,9 +265,9 @@ Public Class _3D
             rwrutrabajo.WriteLine("landmark_min_brightness=" & Chr(34) & ComboBox3.Text & Chr(34))
             rwrutrabajo.Flush()
         Else
-            Posicion = InStr(rusystxtlectura, "landmark_min_brightness=", 1)
+            Posicion = InStr(rusystxtlectura, "landmark_min_brightness=", CompareMethod.Text)
             If Posicion <> 0 Then
-                Posicion = InStr(rusystxtlectura, ";landmark_min_brightness=", 1)
+                Posicion = InStr(rusystxtlectura, ";landmark_min_brightness=", CompareMethod.Text)
                 If Posicion = 0 Then
                     rwrutrabajo.WriteLine(";landmark_min_brightness=" & Chr(34) & ComboBox3.Text & Chr(34))
                     rwrutrabajo.Flush()
@@ -282,9 +282,9 @@ Public Class _3D
             rwrutrabajo.WriteLine("planned_route_visible_behind_mountains=" & Chr(34) & "0" & Chr(34))
             rwrutrabajo.Flush()
         Else
-            Posicion = InStr(rusystxtlectura, "planned_route_visible_behind_mountains=", 1)
+            Posicion = InStr(rusystxtlectura, "planned_route_visible_behind_mountains=", CompareMethod.Text)
             If Posicion <> 0 Then
-                Posicion = InStr(rusystxtlectura, ";planned_route_visible_behind_mountains=", 1)
+                Posicion = InStr(rusystxtlectura, ";planned_route_visible_behind_mountains=", CompareMethod.Text)
                 If Posicion = 0 Then
                     rwrutrabajo.WriteLine(";planned_route_visible_behind_mountains=" & Chr(34) & "0" & Chr(34))
                     rwrutrabajo.Flush()
@@ -299,9 +299,9 @@ Public Class _3D
             rwrutrabajo.WriteLine("fade_around_cursor=" & Chr(34) & "0" & Chr(34))
             rwrutrabajo.Flush()
         Else
-            Posicion = InStr(rusystxtlectura, "fade_around_cursor=", 1)
+            Posicion = InStr(rusystxtlectura, "fade_around_cursor=", CompareMethod.Text)
             If Posicion <> 0 Then
-                Posicion = InStr(rusystxtlectura, ";fade_around_cursor=", 1)
+                Posicion = InStr(rusystxtlectura, ";fade_around_cursor=", CompareMethod.Text)
                 If Posicion = 0 Then
                     rwrutrabajo.WriteLine(";fade_around_cursor=" & Chr(34) & "0" & Chr(34))
                     rwrutrabajo.Flush()
@@ -318,9 +318,9 @@ Public Class _3D
         Else
             ' This substring search also succeeds on a saved "max_pois=" line, so that line alone
             ' is enough to enter this branch.
-            Posicion = InStr(rusystxtlectura, "pois=", 1)
+            Posicion = InStr(rusystxtlectura, "pois=", CompareMethod.Text)
             If Posicion <> 0 Then
-                Posicion = InStr(rusystxtlectura, ";pois=", 1)
+                Posicion = InStr(rusystxtlectura, ";pois=", CompareMethod.Text)
                 If Posicion = 0 Then
                     rwrutrabajo.WriteLine(";pois=" & Chr(34) & "0" & Chr(34))
                     rwrutrabajo.Flush()
@@ -528,9 +528,9 @@ Public Class _3D
             SubCadena = Mid(Linea, 1, InStrRev(Linea, ";", -1, 1) + 0)
             If SubCadena = ";" Then
             Else
-                Posicion = InStr(Linea, "fade_distance_for_car=", 1)
+                Posicion = InStr(Linea, "fade_distance_for_car=", CompareMethod.Text)
                 If Posicion <> 0 Then
-                    Posicion1 = InStr(Linea, "fade_distance_for_car=" & Chr(34), 1)
+                    Posicion1 = InStr(Linea, "fade_distance_for_car=" & Chr(34), CompareMethod.Text)
                     If Posicion1 <> 0 Then
                         ' The + 23 is the 22 characters of the key plus the opening quote, so Mid
                         ' starts at the first character of the value. Example:
@@ -562,9 +562,9 @@ Public Class _3D
             SubCadena = Mid(Linea, 1, InStrRev(Linea, ";", -1, 1) + 0)
             If SubCadena = ";" Then
             Else
-                Posicion = InStr(Linea, "fade_distance_for_guidance_arrow=", 1)
+                Posicion = InStr(Linea, "fade_distance_for_guidance_arrow=", CompareMethod.Text)
                 If Posicion <> 0 Then
-                    Posicion1 = InStr(Linea, "fade_distance_for_guidance_arrow=" & Chr(34), 1)
+                    Posicion1 = InStr(Linea, "fade_distance_for_guidance_arrow=" & Chr(34), CompareMethod.Text)
                     If Posicion1 <> 0 Then
                         Linea = Mid(Linea, InStrRev(Linea, "fade_distance_for_guidance_arrow=" & Chr(34), -1, 1) + 34)
                         Linea = Mid(Linea, 1, InStrRev(Linea, Chr(34), -1, 1) - 1)
@@ -583,9 +583,9 @@ Public Class _3D
             SubCadena = Mid(Linea, 1, InStrRev(Linea, ";", -1, 1) + 0)
             If SubCadena = ";" Then
             Else
-                Posicion = InStr(Linea, "fade_overlap_tolerance=", 1)
+                Posicion = InStr(Linea, "fade_overlap_tolerance=", CompareMethod.Text)
                 If Posicion <> 0 Then
-                    Posicion1 = InStr(Linea, "fade_overlap_tolerance=" & Chr(34), 1)
+                    Posicion1 = InStr(Linea, "fade_overlap_tolerance=" & Chr(34), CompareMethod.Text)
                     If Posicion1 <> 0 Then
                         Linea = Mid(Linea, InStrRev(Linea, "fade_overlap_tolerance=" & Chr(34), -1, 1) + 24)
                         Linea = Mid(Linea, 1, InStrRev(Linea, Chr(34), -1, 1) - 1)
@@ -607,9 +607,9 @@ Public Class _3D
             SubCadena = Mid(Linea, 1, InStrRev(Linea, ";", -1, 1) + 0)
             If SubCadena = ";" Then
             Else
-                Posicion = InStr(Linea, "show_guidance_strip=", 1)
+                Posicion = InStr(Linea, "show_guidance_strip=", CompareMethod.Text)
                 If Posicion <> 0 Then
-                    Posicion1 = InStr(Linea, "show_guidance_strip=" & Chr(34), 1)
+                    Posicion1 = InStr(Linea, "show_guidance_strip=" & Chr(34), CompareMethod.Text)
                     If Posicion1 <> 0 Then
                         Linea = Mid(Linea, InStrRev(Linea, "show_guidance_strip=" & Chr(34), -1, 1) + 21)
                         Linea = Mid(Linea, 1, InStrRev(Linea, Chr(34), -1, 1) - 1)
@@ -628,9 +628,9 @@ Public Class _3D
             SubCadena = Mid(Linea, 1, InStrRev(Linea, ";", -1, 1) + 0)
             If SubCadena = ";" Then
             Else
-                Posicion = InStr(Linea, "show_guidance_arrows=", 1)
+                Posicion = InStr(Linea, "show_guidance_arrows=", CompareMethod.Text)
                 If Posicion <> 0 Then
-                    Posicion1 = InStr(Linea, "show_guidance_arrows=" & Chr(34), 1)
+                    Posicion1 = InStr(Linea, "show_guidance_arrows=" & Chr(34), CompareMethod.Text)
                     If Posicion1 <> 0 Then
                         Linea = Mid(Linea, InStrRev(Linea, "show_guidance_arrows=" & Chr(34), -1, 1) + 22)
                         Linea = Mid(Linea, 1, InStrRev(Linea, Chr(34), -1, 1) - 1)
@@ -649,9 +649,9 @@ Public Class _3D
             SubCadena = Mid(Linea, 1, InStrRev(Linea, ";", -1, 1) + 0)
             If SubCadena = ";" Then
             Else
-                Posicion = InStr(Linea, "use_all_building_textures=", 1)
+                Posicion = InStr(Linea, "use_all_building_textures=", CompareMethod.Text)
                 If Posicion <> 0 Then
-                    Posicion1 = InStr(Linea, "use_all_building_textures=" & Chr(34), 1)
+                    Posicion1 = InStr(Linea, "use_all_building_textures=" & Chr(34), CompareMethod.Text)
                     If Posicion1 <> 0 Then
                         Linea = Mid(Linea, InStrRev(Linea, "use_all_building_textures=" & Chr(34), -1, 1) + 27)
                         Linea = Mid(Linea, 1, InStrRev(Linea, Chr(34), -1, 1) - 1)
@@ -670,9 +670,9 @@ Public Class _3D
             SubCadena = Mid(Linea, 1, InStrRev(Linea, ";", -1, 1) + 0)
             If SubCadena = ";" Then
             Else
-                Posicion = InStr(Linea, "guidancestrip_stretch=", 1)
+                Posicion = InStr(Linea, "guidancestrip_stretch=", CompareMethod.Text)
                 If Posicion <> 0 Then
-                    Posicion1 = InStr(Linea, "guidancestrip_stretch=" & Chr(34), 1)
+                    Posicion1 = InStr(Linea, "guidancestrip_stretch=" & Chr(34), CompareMethod.Text)
                     If Posicion1 <> 0 Then
                         Linea = Mid(Linea, InStrRev(Linea, "guidancestrip_stretch=" & Chr(34), -1, 1) + 23)
                         Linea = Mid(Linea, 1, InStrRev(Linea, Chr(34), -1, 1) - 1)
@@ -691,9 +691,9 @@ Public Class _3D
             SubCadena = Mid(Linea, 1, InStrRev(Linea, ";", -1, 1) + 0)
             If SubCadena = ";" Then
             Else
-                Posicion = InStr(Linea, "guidancearrow_zoomfactor=", 1)
+                Posicion = InStr(Linea, "guidancearrow_zoomfactor=", CompareMethod.Text)
                 If Posicion <> 0 Then
-                    Posicion1 = InStr(Linea, "guidancearrow_zoomfactor=" & Chr(34), 1)
+                    Posicion1 = InStr(Linea, "guidancearrow_zoomfactor=" & Chr(34), CompareMethod.Text)
                     If Posicion1 <> 0 Then
                         Linea = Mid(Linea, InStrRev(Linea, "guidancearrow_zoomfactor=" & Chr(34), -1, 1) + 26)
                         Linea = Mid(Linea, 1, InStrRev(Linea, Chr(34), -1, 1) - 1)
@@ -712,9 +712,9 @@ Public Class _3D
             SubCadena = Mid(Linea, 1, InStrRev(Linea, ";", -1, 1) + 0)
             If SubCadena = ";" Then
             Else
-                Posicion = InStr(Linea, "guidancearrow_first_alpha=", 1)
+                Posicion = InStr(Linea, "guidancearrow_first_alpha=", CompareMethod.Text)
                 If Posicion <> 0 Then
-                    Posicion1 = InStr(Linea, "guidancearrow_first_alpha=" & Chr(34), 1)
+                    Posicion1 = InStr(Linea, "guidancearrow_first_alpha=" & Chr(34), CompareMethod.Text)
                     If Posicion1 <> 0 Then
                         Linea = Mid(Linea, InStrRev(Linea, "guidancearrow_first_alpha=" & Chr(34), -1, 1) + 27)
                         Linea = Mid(Linea, 1, InStrRev(Linea, Chr(34), -1, 1) - 1)
@@ -733,9 +733,9 @@ Public Class _3D
             SubCadena = Mid(Linea, 1, InStrRev(Linea, ";", -1, 1) + 0)
             If SubCadena = ";" Then
             Else
-                Posicion = InStr(Linea, "guidancearrow_second_alpha=", 1)
+                Posicion = InStr(Linea, "guidancearrow_second_alpha=", CompareMethod.Text)
                 If Posicion <> 0 Then
-                    Posicion1 = InStr(Linea, "guidancearrow_second_alpha=" & Chr(34), 1)
+                    Posicion1 = InStr(Linea, "guidancearrow_second_alpha=" & Chr(34), CompareMethod.Text)
                     If Posicion1 <> 0 Then
                         Linea = Mid(Linea, InStrRev(Linea, "guidancearrow_second_alpha=" & Chr(34), -1, 1) + 28)
                         Linea = Mid(Linea, 1, InStrRev(Linea, Chr(34), -1, 1) - 1)
@@ -755,9 +755,9 @@ Public Class _3D
             SubCadena = Mid(Linea, 1, InStrRev(Linea, ";", -1, 1) + 0)
             If SubCadena = ";" Then
             Else
-                Posicion = InStr(Linea, "render_buildings_as_shapes=", 1)
+                Posicion = InStr(Linea, "render_buildings_as_shapes=", CompareMethod.Text)
                 If Posicion <> 0 Then
-                    Posicion1 = InStr(Linea, "render_buildings_as_shapes=" & Chr(34), 1)
+                    Posicion1 = InStr(Linea, "render_buildings_as_shapes=" & Chr(34), CompareMethod.Text)
                     If Posicion1 <> 0 Then
                         Linea = Mid(Linea, InStrRev(Linea, "render_buildings_as_shapes=" & Chr(34), -1, 1) + 28)
                         Linea = Mid(Linea, 1, InStrRev(Linea, Chr(34), -1, 1) - 1)
@@ -776,9 +776,9 @@ Public Class _3D
             SubCadena = Mid(Linea, 1, InStrRev(Linea, ";", -1, 1) + 0)
             If SubCadena = ";" Then
             Else
-                Posicion = InStr(Linea, "max_pois_on_horizont=", 1)
+                Posicion = InStr(Linea, "max_pois_on_horizont=", CompareMethod.Text)
                 If Posicion <> 0 Then
-                    Posicion1 = InStr(Linea, "max_pois_on_horizont=" & Chr(34), 1)
+                    Posicion1 = InStr(Linea, "max_pois_on_horizont=" & Chr(34), CompareMethod.Text)
                     If Posicion1 <> 0 Then
                         Linea = Mid(Linea, InStrRev(Linea, "max_pois_on_horizont=" & Chr(34), -1, 1) + 22)
                         Linea = Mid(Linea, 1, InStrRev(Linea, Chr(34), -1, 1) - 1)
@@ -797,9 +797,9 @@ Public Class _3D
             SubCadena = Mid(Linea, 1, InStrRev(Linea, ";", -1, 1) + 0)
             If SubCadena = ";" Then
             Else
-                Posicion = InStr(Linea, "max_pois=", 1)
+                Posicion = InStr(Linea, "max_pois=", CompareMethod.Text)
                 If Posicion <> 0 Then
-                    Posicion1 = InStr(Linea, "max_pois=" & Chr(34), 1)
+                    Posicion1 = InStr(Linea, "max_pois=" & Chr(34), CompareMethod.Text)
                     If Posicion1 <> 0 Then
                         Linea = Mid(Linea, InStrRev(Linea, "max_pois=" & Chr(34), -1, 1) + 10)
                         Linea = Mid(Linea, 1, InStrRev(Linea, Chr(34), -1, 1) - 1)
@@ -818,9 +818,9 @@ Public Class _3D
             SubCadena = Mid(Linea, 1, InStrRev(Linea, ";", -1, 1) + 0)
             If SubCadena = ";" Then
             Else
-                Posicion = InStr(Linea, "landmark_min_brightness=", 1)
+                Posicion = InStr(Linea, "landmark_min_brightness=", CompareMethod.Text)
                 If Posicion <> 0 Then
-                    Posicion1 = InStr(Linea, "landmark_min_brightness=" & Chr(34), 1)
+                    Posicion1 = InStr(Linea, "landmark_min_brightness=" & Chr(34), CompareMethod.Text)
                     If Posicion1 <> 0 Then
                         Linea = Mid(Linea, InStrRev(Linea, "landmark_min_brightness=" & Chr(34), -1, 1) + 25)
                         Linea = Mid(Linea, 1, InStrRev(Linea, Chr(34), -1, 1) - 1)
@@ -839,9 +839,9 @@ Public Class _3D
             SubCadena = Mid(Linea, 1, InStrRev(Linea, ";", -1, 1) + 0)
             If SubCadena = ";" Then
             Else
-                Posicion = InStr(Linea, "planned_route_visible_behind_mountains=", 1)
+                Posicion = InStr(Linea, "planned_route_visible_behind_mountains=", CompareMethod.Text)
                 If Posicion <> 0 Then
-                    Posicion1 = InStr(Linea, "planned_route_visible_behind_mountains=" & Chr(34), 1)
+                    Posicion1 = InStr(Linea, "planned_route_visible_behind_mountains=" & Chr(34), CompareMethod.Text)
                     If Posicion1 <> 0 Then
                         Linea = Mid(Linea, InStrRev(Linea, "planned_route_visible_behind_mountains=" & Chr(34), -1, 1) + 40)
                         Linea = Mid(Linea, 1, InStrRev(Linea, Chr(34), -1, 1) - 1)
@@ -860,9 +860,9 @@ Public Class _3D
             SubCadena = Mid(Linea, 1, InStrRev(Linea, ";", -1, 1) + 0)
             If SubCadena = ";" Then
             Else
-                Posicion = InStr(Linea, "fade_around_cursor=", 1)
+                Posicion = InStr(Linea, "fade_around_cursor=", CompareMethod.Text)
                 If Posicion <> 0 Then
-                    Posicion1 = InStr(Linea, "fade_around_cursor=" & Chr(34), 1)
+                    Posicion1 = InStr(Linea, "fade_around_cursor=" & Chr(34), CompareMethod.Text)
                     If Posicion1 <> 0 Then
                         Linea = Mid(Linea, InStrRev(Linea, "fade_around_cursor=" & Chr(34), -1, 1) + 20)
                         Linea = Mid(Linea, 1, InStrRev(Linea, Chr(34), -1, 1) - 1)
@@ -883,9 +883,9 @@ Public Class _3D
             Else
                 ' "pois=" is also found inside "max_pois=" lines, so a live max_pois line reaches
                 ' this block as well. Its value only ticks a box when it is exactly "1" or "0".
-                Posicion = InStr(Linea, "pois=", 1)
+                Posicion = InStr(Linea, "pois=", CompareMethod.Text)
                 If Posicion <> 0 Then
-                    Posicion1 = InStr(Linea, "pois=" & Chr(34), 1)
+                    Posicion1 = InStr(Linea, "pois=" & Chr(34), CompareMethod.Text)
                     If Posicion1 <> 0 Then
                         Linea = Mid(Linea, InStrRev(Linea, "pois=" & Chr(34), -1, 1) + 6)
                         Linea = Mid(Linea, 1, InStrRev(Linea, Chr(34), -1, 1) - 1)
