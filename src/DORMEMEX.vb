@@ -24,7 +24,7 @@ Public Class DORMEMEX
     Private rusystxt As String = System.IO.Path.GetTempPath & "sysconfigurator\sys.tmp"
     Private rutrabajo0 As String = System.IO.Path.GetTempPath & "sysconfigurator\extprograms.tmp"
     Private rutrabajo11 As String = System.IO.Path.GetTempPath & "sysconfigurator\utility.tmp"
-    Private rutrabajo12 As String = System.IO.Path.GetTempPath & "sysconfigurator\mapchanger.tmp"
+    Private rutrabajo12 As String = System.IO.Path.GetTempPath & "sysconfigurator\Mapchanger.tmp"
     Private rutrabajo13 As String = System.IO.Path.GetTempPath & "sysconfigurator\Homework.tmp"
     Private rutrabajo14 As String = System.IO.Path.GetTempPath & "sysconfigurator\folders.tmp"
     Private Posicion, Posicion1 As Integer

@@ -136,19 +136,19 @@ Partial Public Class Form1
                     fpos1 = InStr(DidChange, ";  |  Creado con SysConfigurator", CompareMethod.Text)
                     fpos2 = InStr(DidChange, ";  |  Created with SysConfigurator", CompareMethod.Text)
                     fpos3 = InStr(DidChange, ";  |    Créé avec SysConfigurator", CompareMethod.Text)
-                    fpos4 = InStr(DidChange, ";  |              www.toolsite.example  -  www.netportal.example              |", CompareMethod.Text)
+                    fpos4 = InStr(DidChange, ";  |          www.obnorio.example  -  www.cyronia.example          |", CompareMethod.Text)
                     If fpos = 0 Then
                         If fpos1 = 0 Then
                             If fpos2 = 0 Then
                                 If fpos3 = 0 Then
                                     If fpos4 = 0 Then
+                                        ' One pass removes one space on each side: "a = 1"
+                                        ' becomes "a=1", but "a  =  1" becomes "a = 1".
+                                        DidChange = DidChange.Replace("= ", "=")
+                                        DidChange = DidChange.Replace(" =", "=")
                                         ' Only consecutive repeats are dropped, and under Option
                                         ' Compare Text the match ignores case.
                                         If DidChange <> PrevLine Then
-                                            ' One pass removes one space on each side: "a = 1"
-                                            ' becomes "a=1", but "a  =  1" becomes "a = 1".
-                                            DidChange = DidChange.Replace("= ", "=")
-                                            DidChange = DidChange.Replace(" =", "=")
                                             objWriter.WriteLine(DidChange)
                                             objWriter.Flush()
                                         End If

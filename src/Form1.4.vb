@@ -238,11 +238,11 @@ Partial Public Class Form1
                             paquete = "navigation"
                             seccion = "navigation"
                         Case Is = 51
-                            paquete = "nReservar8"
-                            seccion = "nReservar8"
+                            paquete = "nReserva8"
+                            seccion = "nReserva8"
                         Case Is = 52
-                            paquete = "nReservar9"
-                            seccion = "nReservar9"
+                            paquete = "nReserva9"
+                            seccion = "nReserva9"
                         Case Is = 53
                             paquete = "oasis.pictures"
                             seccion = "oasis.pictures"
@@ -1113,15 +1113,7 @@ Partial Public Class Form1
                         Case Is = 163
                             paquete = "warning"
                     End Select
-                    Dim ln, ruta As String
-                    Dim lnc As Integer
-                    lnc = rutrabajo.Length
-                    lnc = lnc - 6
-                    ruta = Mid$(rutrabajo, 1, InStrRev(rutrabajo, "\", , CompareMethod.Text) - lnc)
-                    If ruta = "file:\\" Then
-                        lnc = lnc - 1
-                        rutrabajo = Mid$(rutrabajo, InStrRev(rutrabajo, "\", , CompareMethod.Text) - lnc)
-                    End If
+                    Dim ln As String
                     ' Collapses doubled backslashes in the shared rutrabajo field. The sys.tmp
                     ' check and the deletion at the end of the handler then use the collapsed
                     ' path. This runs on every pass.
@@ -1312,11 +1304,11 @@ Partial Public Class Form1
                                     Case Is = 69
                                         If linea = "route" Then n = 1
                                     Case Is = 70
-                                        If linea = "nReserva10" Then n = 1
+                                        If linea = "rReserva10" Then n = 1
                                     Case Is = 71
-                                        If linea = "nReserva11" Then n = 1
+                                        If linea = "rReserva11" Then n = 1
                                     Case Is = 72
-                                        If linea = "nReserva12" Then n = 1
+                                        If linea = "rReserva12" Then n = 1
                                     Case Is = 73
                                         If linea = "scheduler" Then n = 1
                                     Case Is = 74

@@ -604,12 +604,11 @@ Partial Public Class Form1
             'Si existe el archivo arranque
         Else
             Dim txt As System.IO.StreamReader
-            Dim chorra As String
 
             txt = New System.IO.StreamReader(sesc)
-            chorra = txt.ReadLine
+            chichorro = txt.ReadLine
             txt.Close()
-            WebBrowser1.Navigate("http://www.foro.example/obnorio/index.php?action=logout;sesc=" & chorra)
+            WebBrowser1.Navigate("http://www.foro.example/obnorio/index.php?action=logout;sesc=" & chichorro)
 
 
 
@@ -624,12 +623,12 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub WebBrowser1_Navigated()
+    Private Sub WebBrowser1_Navigated() Handles WebBrowser1.DocumentCompleted
         If cerrando = 1 Then
             WebBrowser3.Navigate("http://www.foro.example/obnorio/index.php?action=logout;sesc=" & chichorro)
         End If
     End Sub
-    Private Sub WebBrowser3_Navigated()
+    Private Sub WebBrowser3_Navigated() Handles WebBrowser3.DocumentCompleted
         If cerrando = 1 Then
             Application.Exit()
 

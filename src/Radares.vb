@@ -8,7 +8,7 @@ Imports System.IO
 ''' in this class ignores case, Select Case labels included.
 ''' </summary>
 Public Class Radares
-    Public LangTELRANIX As String = Path.GetTempPath & "LangTELRANIX.tmp"
+    Public LangSPPC As String = Path.GetTempPath & "LangSPPC.tmp"
     ''' <summary>
     ''' Declared as String but compared with numbers throughout, so the stored text is converted on
     ''' each comparison. The code uses 5 for Spanish, 0 for English and 1 for French. Any other
@@ -407,8 +407,9 @@ seguir:
 
     ''' <summary>
     ''' The Yes and No boxes of each pair exclude each other, but both may be off. funcionescritura
-    ''' treats "neither" as "leave the baseline value", not as No. Clearing Yes also clears the
-    ''' automatic setup box, which stays checked only while all of its presets hold.
+    ''' treats "neither" as "leave the baseline value", not as No. Leaving a preset of the automatic
+    ''' setup box (voice Yes, approach beep No, repeat No) clears that box, which stays checked only
+    ''' while all of its presets hold.
     ''' </summary>
     Private Sub CheckBox6_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox6.CheckedChanged
         If CheckBox6.Checked = True Then CheckBox6n.Checked = False
@@ -419,14 +420,14 @@ seguir:
     End Sub
     Private Sub CheckBox7_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox7.CheckedChanged
         If CheckBox7.Checked = True Then CheckBox7n.Checked = False
-        If CheckBox7.Checked = False Then CheckBox11.Checked = False
+        If CheckBox7.Checked = True Then CheckBox11.Checked = False
     End Sub
     Private Sub CheckBox7n_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox7n.CheckedChanged
         If CheckBox7n.Checked = True Then CheckBox7.Checked = False
     End Sub
     Private Sub CheckBox8_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox8.CheckedChanged
         If CheckBox8.Checked = True Then CheckBox8n.Checked = False
-        If CheckBox8.Checked = False Then CheckBox11.Checked = False
+        If CheckBox8.Checked = True Then CheckBox11.Checked = False
     End Sub
     Private Sub CheckBox8n_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox8n.CheckedChanged
         If CheckBox8n.Checked = True Then CheckBox8.Checked = False
@@ -575,12 +576,6 @@ lectorcat:
                 Linea = Mid(Linea, 1, InStrRev(Linea, Chr(34), , CompareMethod.Text) - 1)
                 ComboBox10.Text = Linea
                 CheckBox10.Checked = True
-            Else
-                If Idioma = 5 Then
-                    ComboBox10.Text = "Ninguno"
-                Else
-                    ComboBox10.Text = "None"
-                End If
             End If
             Linea = lector7.ReadLine()
         Loop
@@ -1058,6 +1053,7 @@ lectorsys:
             ' ro 1 to 15 maps to categories 0, 1, 2, 3, 4, 7, 8, 9, 10, 11, 16, 17, 20, 21 and 31,
             ' the same numbers used in ComboBox0_SelectedIndexChanged. The two lists must change
             ' together.
+            Dim enpantalla As String = variable
             For ro As Integer = 1 To 15
                 Select Case ro
                     Case 1
@@ -1242,9 +1238,10 @@ lectorsys:
                         funcionescritura()
                 End Select
             Next ro
-            ' The loop leaves variable at 31 and ComboBox9 holding the text of category 31. This
-            ' block puts back the notice of the category shown in ComboBox0, with a trailing
-            ' period.
+            ' The loop leaves variable at 31 and ComboBox9 holding the text of category 31. The
+            ' category on screen is put back, and this block puts back the notice of the category
+            ' shown in ComboBox0, with a trailing period.
+            variable = enpantalla
             Dim textrab As String = ComboBox0.Text
             Select Case textrab
                 Case "Radar fijo"
@@ -1640,8 +1637,6 @@ lectorsys:
                     funcionescritura()
             End Select
         Next ro
-        ' Runs before FuncionEspecial, so that FuncionEspecial works on the rebuilt warning.tmp.
-        FuncionEspecial2()
 
 ' Also reached by GoTo from the case without automatic setup, so the writer is closed on both
 ' paths.
@@ -1692,6 +1687,9 @@ Saltar:
 
         ' Runs last and has its own error trap.
         FuncionEspecial()
+        ' With automatic setup, runs after FuncionEspecial, so it rebuilds a warning.tmp whose
+        ' warn_distances is already commented out.
+        FuncionEspecial2()
         Me.Close()
     End Sub
 
@@ -1711,7 +1709,7 @@ Saltar:
         If CheckBox9.Checked = False Then CheckBox11.Checked = False
     End Sub
     Private Sub CheckBox10_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox10.CheckedChanged
-        If CheckBox10.Checked = False Then CheckBox11.Checked = False
+        If CheckBox10.Checked = True Then CheckBox11.Checked = False
     End Sub
     Private Sub CheckBox13_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox13.CheckedChanged
         If CheckBox13.Checked = True Then CheckBox13n.Checked = False
@@ -1774,13 +1772,13 @@ alli:
     End Sub
     ''' <summary>
     ''' Sets every text and fills ComboBox0, ComboBox9 and ComboBox10 for the language in the first
-    ''' line of LangTELRANIX, using Spanish when the file is missing. Items are added and never
+    ''' line of LangSPPC, using Spanish when the file is missing. Items are added and never
     ''' cleared, so this runs once per form load.
     ''' </summary>
     Private Sub FunIdioma()
         Idioma = 5
-        If File.Exists(LangTELRANIX) Then
-            Dim lectidoma As New StreamReader(LangTELRANIX)
+        If File.Exists(LangSPPC) Then
+            Dim lectidoma As New StreamReader(LangSPPC)
             Idioma = lectidoma.ReadLine()
             lectidoma.Close()
         End If
@@ -1887,9 +1885,9 @@ alli:
             Label4.Text = "Radar voice"
             Label1.Text = "Approximation notice beep"
             Label3.Text = "Pepeat notice"
-            Label5.Text = "Notic"
+            Label5.Text = "Overspeed notice"
 
-            CheckBox9.Text = "Overspeed notice"
+            CheckBox9.Text = "Notice"
             ComboBox9.Text = "Attention. Fixed camera"
             ComboBox9.Items.Add("Attention. Fixed camera")
             ComboBox9.Items.Add("Attention. Radar camouflage")
@@ -1992,35 +1990,6 @@ alli:
         End If
 
         ' The sound names are the same for every language and are listed after the "none" entry.
-        ComboBox10.Items.Add("!alert1")
-        ComboBox10.Items.Add("!alert2")
-        ComboBox10.Items.Add("!alert3")
-        ComboBox10.Items.Add("!alert4")
-        ComboBox10.Items.Add("!alert5")
-        ComboBox10.Items.Add("!alert6")
-        ComboBox10.Items.Add("!back")
-        ComboBox10.Items.Add("!button")
-        ComboBox10.Items.Add("!checkoff")
-        ComboBox10.Items.Add("!checkon")
-        ComboBox10.Items.Add("!ding")
-        ComboBox10.Items.Add("!ding_left")
-        ComboBox10.Items.Add("!ding_right")
-        ComboBox10.Items.Add("!ding_straight")
-        ComboBox10.Items.Add("!disabled")
-        ComboBox10.Items.Add("!invalid")
-        ComboBox10.Items.Add("!key")
-        ComboBox10.Items.Add("!key_release")
-        ComboBox10.Items.Add("!mapclick")
-        ComboBox10.Items.Add("!msgbox")
-        ComboBox10.Items.Add("!nav_ding")
-        ComboBox10.Items.Add("!nav_dingding")
-        ComboBox10.Items.Add("!proxi")
-        ComboBox10.Items.Add("!radio")
-        ComboBox10.Items.Add("!success")
-        ComboBox10.Items.Add("!vr_activate")
-        ComboBox10.Items.Add("!vr_confirm")
-        ComboBox10.Items.Add("!vr_deactivate")
-        ComboBox10.Items.Add("!wheelNinguno")
         ComboBox10.Items.Add("!alert1")
         ComboBox10.Items.Add("!alert2")
         ComboBox10.Items.Add("!alert3")

@@ -310,22 +310,18 @@ Partial Public Class Radares31
     End Sub
 
     ''' <summary>
-    ''' Same pairing as CheckBox6: ticking this box clears CheckBox7n, and unticking it clears
+    ''' Ticking this box clears CheckBox7n and, against the automatic preset (approach beep No),
     ''' CheckBox11.
     ''' </summary>
     Private Sub CheckBox7_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox7.CheckedChanged
         If CheckBox7.Checked = True Then
             CheckBox7n.Checked = False
         End If
-        If CheckBox7.Checked = False Then
+        If CheckBox7.Checked = True Then
             CheckBox11.Checked = False
         End If
     End Sub
 
-    ''' <summary>
-    ''' Ticking this box unticks CheckBox7, and that change clears CheckBox11 through CheckBox7's
-    ''' handler.
-    ''' </summary>
     Private Sub CheckBox7n_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox7n.CheckedChanged
         If CheckBox7n.Checked = True Then
             CheckBox7.Checked = False
@@ -334,7 +330,7 @@ Partial Public Class Radares31
     End Sub
 
     ''' <summary>
-    ''' Same pairing as CheckBox6: ticking this box clears CheckBox8n, and unticking it clears
+    ''' Ticking this box clears CheckBox8n and, against the automatic preset (repeat No),
     ''' CheckBox11.
     ''' </summary>
     Private Sub CheckBox8_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox8.CheckedChanged
@@ -342,16 +338,12 @@ Partial Public Class Radares31
             CheckBox8n.Checked = False
 
         End If
-        If CheckBox8.Checked = False Then
+        If CheckBox8.Checked = True Then
             CheckBox11.Checked = False
         End If
 
     End Sub
 
-    ''' <summary>
-    ''' Ticking this box unticks CheckBox8, and that change clears CheckBox11 through CheckBox8's
-    ''' handler.
-    ''' </summary>
     Private Sub CheckBox8n_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox8n.CheckedChanged
         If CheckBox8n.Checked = True Then
             CheckBox8.Checked = False

@@ -126,9 +126,6 @@ parte3:
                 If puntoycoma = ";" Then GoTo parte4
                 Posicion = InStr(Linea, "approach_beep_sound=")
                 If Posicion = 0 Then
-                    ' Idioma is a String compared with a number, so it must hold numeric text. 5
-                    ' gets the "Ninguno" label and anything else gets "None".
-                    If Idioma = 5 Then ComboBox10.Text = "Ninguno" Else ComboBox10.Text = "None"
                     GoTo parte4
                 End If
                 Posicion1 = InStr(Linea, "approach_beep_sound=" & Chr(34))

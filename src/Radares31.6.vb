@@ -33,6 +33,7 @@ Partial Public Class Radares31
             ' order. Every Case sets variable and ComboBox9.Text before calling funcionescritura.
             ' Moving the call above either assignment would change what those two hold at the
             ' moment of the call.
+            Dim enpantalla As String = variable
             For i = 1 To 31
                 Select Case i
                     Case 1
@@ -237,6 +238,8 @@ Partial Public Class Radares31
                         Call funcionescritura()
                 End Select
             Next i
+            ' The category on screen is put back, so the next switch or Accept saves to it.
+            variable = enpantalla
             ' ComboBox0.Text is read only after all 31 writes. Its value at this point alone
             ' decides the text left in ComboBox9.
             resp1 = ComboBox0.Text
@@ -259,8 +262,8 @@ Partial Public Class Radares31
                     ComboBox9.Text = "Atención. Radar de semáforo"
                 Case "Radar fijo de velocidad variable"
                     ComboBox9.Text = "Atención. Radar fijo de velocidad variable"
-                Case "Radar móvil de velocidad variable"
-                    ComboBox9.Text = "Atención. Radar móvil de velocidad variable"
+                Case "Radar camuflado de velocidad variable"
+                    ComboBox9.Text = "Atención. Radar camuflado de velocidad variable"
                 Case "Punto de circulación peligroso"
                     ComboBox9.Text = "Atención. Punto de circulación peligroso"
                 Case "Curva peligrosa"
@@ -320,10 +323,10 @@ Partial Public Class Radares31
                     ComboBox9.Text = "Attention. Radar controlled segment"
                 Case "Trafic light radar"
                     ComboBox9.Text = "Attention. Trafic light radar"
-                Case "Variable speed radar fixed"
-                    ComboBox9.Text = "Attention. Variable speed radar fixed"
-                Case "Variable speed radar camouflage"
-                    ComboBox9.Text = "Attention. Variable speed radar camouflage"
+                Case "Variable speed fixed camera"
+                    ComboBox9.Text = "Attention. Variable speed fixed camera"
+                Case "Variable speed camouflage radar"
+                    ComboBox9.Text = "Attention. Variable speed camouflage radar"
                 Case "About dangerous traffic"
                     ComboBox9.Text = "Attention. About dangerous traffic"
                 Case "Dangerous curve"

@@ -119,7 +119,7 @@ Partial Public Class Radares31
         End If
         ' When CheckBox11 is unchecked, funcionescritura runs once with whatever variable and
         ' ComboBox9.Text already hold. When it is checked, it runs once for each of the 31 cases
-        ' below, then FuncionEspecial2 runs.
+        ' below, and FuncionEspecial2 runs after FuncionEspecial at the end.
         If CheckBox11.Checked = False Then
             funcionescritura()
         Else               'Tipo de camaras de velocidad    -> Selecionadas todas Speedcam_category_0
@@ -160,7 +160,7 @@ Partial Public Class Radares31
                     Case 3
                         variable = 2
                         If Idioma = 5 Then
-                            ComboBox9.Text = "Atención. Radar de tramo controlado"
+                            ComboBox9.Text = "Atención. Cámara de seguridad"
                         End If
                         If Idioma = 0 Then
                             ComboBox9.Text = "Attention. Security camera"
@@ -507,9 +507,6 @@ Partial Public Class Radares31
                         funcionescritura()
                 End Select
             Next
-            ' This runs only in the all-categories branch, after the last category has been
-            ' written and before speedcam.tmp is closed.
-            FuncionEspecial2()
         End If
         ' speedcam.tmp is complete only after this Close, so the cleanup below comes after it.
         objstream1.Close()         'Cierre fichero de trabajo
@@ -564,6 +561,9 @@ Partial Public Class Radares31
         Next
         ' This runs after the empty temporary files are gone, so it sees only files with content.
         FuncionEspecial()
+        ' With automatic setup, runs after FuncionEspecial, so it rebuilds a warning.tmp whose
+        ' warn_distances is already commented out.
+        FuncionEspecial2()
         ' Closing the form ends the dialog. Nothing below this line runs in the handler.
         Me.Close()
     End Sub
@@ -592,8 +592,8 @@ Partial Public Class Radares31
         End If
     End Sub
     ''' <summary>
-    ''' Clearing CheckBox9 or CheckBox10 also clears CheckBox11, which turns off the all-categories
-    ''' branch in Button2_Click.
+    ''' Clearing CheckBox9, or ticking CheckBox10 against the preset, clears CheckBox11, which
+    ''' turns off the all-categories branch in Button2_Click.
     ''' </summary>
     Private Sub CheckBox9_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox9.CheckedChanged
         If CheckBox9.Checked = False Then
@@ -601,7 +601,7 @@ Partial Public Class Radares31
         End If
     End Sub
     Private Sub CheckBox10_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox10.CheckedChanged
-        If CheckBox10.Checked = False Then
+        If CheckBox10.Checked = True Then
             CheckBox11.Checked = False
         End If
     End Sub

@@ -2,12 +2,6 @@ Partial Public Class Radares31
 	Inherits System.Windows.Forms.Form
 
 	''' <summary>
-	''' Path of the file whose first line selects the interface language; it must be set before
-	''' FunIdioma runs.
-	''' </summary>
-	Public LangTELRANIX As String
-
-	''' <summary>
 	''' Makes sure that warn_distances is commented out in the temporary warnings file whenever the
 	''' minimum warning distance or the maximum lookahead option is ticked. The user is told once,
 	''' in the current language, when an active entry gets commented out.
@@ -102,7 +96,7 @@ Partial Public Class Radares31
 	End Sub
 
 	''' <summary>
-	''' Fills in the texts and list items in the language read from the first line of LangTELRANIX.
+	''' Fills in the texts and list items in the language read from the first line of LangSPPC.
 	''' Items.Add only ever appends, so calling this twice on the same form duplicates every list.
 	''' </summary>
 	Private Sub FunIdioma()
@@ -110,8 +104,8 @@ Partial Public Class Radares31
 		' handled; any other number leaves the designer texts in place and only adds the sound
 		' list.
 		Idioma = 5
-		If System.IO.File.Exists(LangTELRANIX) Then
-			Dim objReader As New System.IO.StreamReader(LangTELRANIX)
+		If System.IO.File.Exists(LangSPPC) Then
+			Dim objReader As New System.IO.StreamReader(LangSPPC)
 			' Only the first line is read, and it must hold a number for the comparisons below to
 			' work.
 			Idioma = objReader.ReadLine()
@@ -129,7 +123,6 @@ Partial Public Class Radares31
 			' Text is set before the items are added, so the box shows this entry even though
 			' nothing is selected by index.
 			ComboBox0.Text = "Radar fijo"
-			ComboBox0.Items.Add("Radar fijo")
 			ComboBox0.Items.Add("Radar fijo")
 			ComboBox0.Items.Add("Radar camuflado")
 			ComboBox0.Items.Add("Cámara de seguridad")
@@ -288,8 +281,8 @@ Partial Public Class Radares31
 			Label4.Text = "Radar voice"
 			Label1.Text = "Approximation notice beep"
 			Label3.Text = "Pepeat notice"
-			Label5.Text = "Notic"
-			CheckBox9.Text = "Overspeed notice"
+			Label5.Text = "Overspeed notice"
+			CheckBox9.Text = "Notice"
 			ComboBox9.Text = "Attention. Fixed camera"
 			CheckBox10.Text = "Beep sound"
 			ComboBox10.Text = "None"
@@ -396,35 +389,6 @@ Partial Public Class Radares31
 			Me.Text = "Radars"
 		End If
 		' Sonidos
-		ComboBox10.Items.Add("!alert1")
-		ComboBox10.Items.Add("!alert2")
-		ComboBox10.Items.Add("!alert3")
-		ComboBox10.Items.Add("!alert4")
-		ComboBox10.Items.Add("!alert5")
-		ComboBox10.Items.Add("!alert6")
-		ComboBox10.Items.Add("!back")
-		ComboBox10.Items.Add("!button")
-		ComboBox10.Items.Add("!checkoff")
-		ComboBox10.Items.Add("!checkon")
-		ComboBox10.Items.Add("!ding")
-		ComboBox10.Items.Add("!ding_left")
-		ComboBox10.Items.Add("!ding_right")
-		ComboBox10.Items.Add("!ding_straight")
-		ComboBox10.Items.Add("!disabled")
-		ComboBox10.Items.Add("!invalid")
-		ComboBox10.Items.Add("!key")
-		ComboBox10.Items.Add("!key_release")
-		ComboBox10.Items.Add("!mapclick")
-		ComboBox10.Items.Add("!msgbox")
-		ComboBox10.Items.Add("!nav_ding")
-		ComboBox10.Items.Add("!nav_dingding")
-		ComboBox10.Items.Add("!proxi")
-		ComboBox10.Items.Add("!radio")
-		ComboBox10.Items.Add("!success")
-		ComboBox10.Items.Add("!vr_activate")
-		ComboBox10.Items.Add("!vr_confirm")
-		ComboBox10.Items.Add("!vr_deactivate")
-		ComboBox10.Items.Add("!wheelNinguno")
 		ComboBox10.Items.Add("!alert1")
 		ComboBox10.Items.Add("!alert2")
 		ComboBox10.Items.Add("!alert3")

@@ -345,18 +345,18 @@ Public Class TTS
 
                         Case "CRITICAL"
                             If Idioma = 5 Then ComboBox9.Text = "Crítica"
-                            If Idioma = 1 Then ComboBox9.Text = "Critical"
-                            If Idioma = 0 Then ComboBox9.Text = "Grave"
+                            If Idioma = 0 Then ComboBox9.Text = "Critical"
+                            If Idioma = 1 Then ComboBox9.Text = "Grave"
 
                         Case "VERY_HIGH"
                             If Idioma = 5 Then ComboBox9.Text = "Muy alta"
-                            If Idioma = 1 Then ComboBox9.Text = "Very high"
-                            If Idioma = 0 Then ComboBox9.Text = "Très haut"
+                            If Idioma = 0 Then ComboBox9.Text = "Very high"
+                            If Idioma = 1 Then ComboBox9.Text = "Très haut"
 
                         Case "HIGH"
                             If Idioma = 5 Then ComboBox9.Text = "Alta"
-                            If Idioma = 1 Then ComboBox9.Text = "High"
-                            If Idioma = 0 Then ComboBox9.Text = "Haut"
+                            If Idioma = 0 Then ComboBox9.Text = "High"
+                            If Idioma = 1 Then ComboBox9.Text = "Haut"
 
                         Case "NORMAL"
                             ' "Normal" is the same in every language, so it is set without
@@ -365,13 +365,13 @@ Public Class TTS
 
                         Case "LOW"
                             If Idioma = 5 Then ComboBox9.Text = "Baja"
-                            If Idioma = 1 Then ComboBox9.Text = "Low"
-                            If Idioma = 0 Then ComboBox9.Text = "Bas"
+                            If Idioma = 0 Then ComboBox9.Text = "Low"
+                            If Idioma = 1 Then ComboBox9.Text = "Bas"
 
                         Case "VERY_LOW"
                             If Idioma = 5 Then ComboBox9.Text = "Muy baja"
-                            If Idioma = 1 Then ComboBox9.Text = "Very low"
-                            If Idioma = 0 Then ComboBox9.Text = "Très bas"
+                            If Idioma = 0 Then ComboBox9.Text = "Very low"
+                            If Idioma = 1 Then ComboBox9.Text = "Très bas"
                     End Select
                 End If
             End If

@@ -12,7 +12,7 @@ Public Class _3D
     ''' <summary>
     ''' Output of this dialog, rebuilt on every Accept and read back on Load.
     ''' </summary>
-    Dim rutrabajo As String = System.IO.Path.GetTempPath & "sysconfigurator\3D.tmp"
+    Dim rutrabajo As String = System.IO.Path.GetTempPath & "sysconfigurator\3d.tmp"
     ''' <summary>
     ''' Saved settings. This dialog only reads this file, for initial values and for the
     ''' commented-line check.
