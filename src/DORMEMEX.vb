@@ -202,9 +202,6 @@ lecturamapchanger:
         Dim leesys5 As StreamReader = New StreamReader(rutatmp)
         Dim leesys6 As StreamReader = New StreamReader(rutatmp)
 
-        Dim leesys60 As StreamReader = New StreamReader(rutatmp)
-        Dim leesys61 As StreamReader = New StreamReader(rutatmp)
-
         Linea = leesys4.ReadLine()
         Do While Linea IsNot Nothing
             puntoycoma = (Mid(Linea, 1, InStrRev(Linea, ";", , CompareMethod.Text) + 0)) 'Recortamos si esta comentada la linea y buscamos la primera letra válida
@@ -418,7 +415,6 @@ lecturafolders:
                     End If
                     Linea = ultra0.ReadLine()
                 Loop
-                ultra0.Close()
             End If
             If J = 0 Or J = 1 Or J = 4 Or J = 5 Then
                 Linea = ultra1.ReadLine()
@@ -439,7 +435,6 @@ lecturafolders:
                     End If
                     Linea = ultra1.ReadLine()
                 Loop
-                ultra1.Close()
             End If
             If J = 0 Or J = 1 Or J = 2 Or J = 3 Then
                 Linea = ultra2.ReadLine()
@@ -458,8 +453,10 @@ lecturafolders:
                     End If
                     Linea = ultra2.ReadLine()
                 Loop
-                ultra2.Close()
             End If
+            ultra0.Close()
+            ultra1.Close()
+            ultra2.Close()
         End If
 lecturafavoritos:
         ' With neither Homework.tmp nor sys.tmp present, the language defaults stay in the

@@ -1244,7 +1244,7 @@ salta10:
             Me.ComboBox2.Items.Add("Centro")
             Me.ComboBox2.Items.Add("Derecha")
 
-            Me.ComboBox3.Text = ""
+            Me.ComboBox3.Text = "Azul marino"
             Me.ComboBox3.Items.Add("Amarillo")
             Me.ComboBox3.Items.Add("Azul claro")
             Me.ComboBox3.Items.Add("Azul marino")

@@ -34,9 +34,9 @@ Public Class Ruta
 
         Dim Iniciolin As String
         Dim rulocal As String
-        If File.Exists(rutrabajo) Then rulocal = rutrabajo
-        ' When both files exist, sys.tmp is read, because it is assigned second.
         If File.Exists(rusystxt) Then rulocal = rusystxt
+        ' When both files exist, the dialog's own route.tmp is read, because it is assigned second.
+        If File.Exists(rutrabajo) Then rulocal = rutrabajo
         If File.Exists(rutrabajo) Or File.Exists(rusystxt) Then
             ' There is one reader per key, and each loop below scans the whole file for one key
             ' only. Because every loop runs to the end of the file, the last matching uncommented
@@ -66,10 +66,14 @@ Public Class Ruta
                         ' "route_type=" is 11 characters, so +12 skips the key and the opening
                         ' quote. For route_type="ECO" the key starts at 1, Mid from 13 gives ECO",
                         ' and the next line cuts at the last quote. InStrRev takes the last
-                        ' occurrence of the key in the line. Only the quoted form is handled for
-                        ' this key.
-                        Linea = Mid(Linea, (InStrRev(Linea, "route_type=", Compare:=CompareMethod.Text) + 12))
-                        Linea = Mid(Linea, 1, (InStrRev(Linea, Chr(34), Compare:=CompareMethod.Text) - 1))
+                        ' occurrence of the key in the line. Unquoted, route_type=ECO gives ECO.
+                        Posicion1 = InStr(Linea, "route_type=" & Chr(34), Compare:=CompareMethod.Text)
+                        If Posicion1 <> 0 Then
+                            Linea = Mid(Linea, (InStrRev(Linea, "route_type=", Compare:=CompareMethod.Text) + 12))
+                            Linea = Mid(Linea, 1, (InStrRev(Linea, Chr(34), Compare:=CompareMethod.Text) - 1))
+                        Else
+                            Linea = Mid(Linea, (InStrRev(Linea, "route_type=", Compare:=CompareMethod.Text) + 11))
+                        End If
                         ' Option Compare Text makes this match ignore case. Only FAST is
                         ' translated to the localized label. ECO, SIMPLE or any other value is
                         ' shown as read.
