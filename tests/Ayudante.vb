@@ -121,3 +121,18 @@ Module Hilos
         Loop
     End Sub
 End Module
+
+Module Controles
+    ''' <summary>A control of f by its name, for dialogs that share control names (Radares,
+    ''' Radares31).</summary>
+    Function C(Of T As Control)(f As Form, nombre As String) As T
+        Return CType(f.Controls.Find(nombre, True).Single(), T)
+    End Function
+
+    ''' <summary>Picks an item as a user does: the list has the focus while it changes.</summary>
+    Sub Elegir(lista As ComboBox, indice As Integer)
+        lista.Focus()
+        Application.DoEvents()
+        lista.SelectedIndex = indice
+    End Sub
+End Module
