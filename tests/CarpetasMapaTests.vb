@@ -81,11 +81,17 @@ Public Class CarpetasMapaTests
             f.ComboBox5b.Text = "\SD\m.exe"
             ConVentanas(Sub() f.Button2.PerformClick(), AddressOf Aceptar)
             Assert.True(f.IsDisposed)
+            ' Closed, it holds none of the files it read: each opens for exclusive use.
+            For Each leido In {"sys.tmp", "Mapchanger.tmp"}
+                Using New FileStream(Tmp(leido), FileMode.Open, FileAccess.ReadWrite, FileShare.None)
+                End Using
+            Next
         Next
         Dim externos = File.ReadAllLines(Tmp("extprograms.tmp"))
         Assert.Equal("[extprograms]", externos(0))
         Assert.Contains("name1=""Mapas2""", externos)
         Assert.Contains("path1=""\SD\m.exe""", externos)
+        Assert.Contains("Mapchanger.tmp", Directory.GetFiles(Carpeta).Select(Function(r) Path.GetFileName(r)))
         Assert.Contains("ExeName=""\SD\iGO\iGO.exe""", File.ReadAllLines(Tmp("Mapchanger.tmp")))
     End Sub
 End Class

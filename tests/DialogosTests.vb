@@ -89,6 +89,8 @@ Public Class DialogosTests
         Assert.IsType(Of Otros3D)(otros.Single())
         f.ComboBox9.Text = "400"
         f.Button2.PerformClick()
+        ' Named as Crear Sys.txt looks for it, letter case included.
+        Assert.Contains("3d.tmp", Directory.GetFiles(Carpeta).Select(Function(r) Path.GetFileName(r)))
         Assert.Contains("fade_distance_for_car=""400""", File.ReadAllLines(Tmp("3d.tmp")))
         Assert.Contains("roadsign_font_size=""14""", File.ReadAllLines(Tmp("3d_config.tmp")))
         Assert.Contains("work_dir=""\SD\cars""", File.ReadAllLines(Tmp("3dcar.tmp")))

@@ -172,6 +172,24 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Sub ElBotonCerrarSinSesionGuardadaDesconectaDelForoYCierraAlTerminarLasPaginas()
+        EnHilo(Sub()
+                   Limpiar()
+                   File.WriteAllText(Temp("sesc.tmp"), "token" & vbCrLf)
+                   Dim f = Abrir(New Form1())
+                   f.Button21.PerformClick()
+                   Assert.False(File.Exists(Temp("sesc.tmp")))
+                   Assert.Equal("token", GetType(Form1).GetField("chichorro", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f))
+                   ' The forum's pages cannot load here: their completion is raised as the browser would.
+                   For Each navegador In {f.WebBrowser1, f.WebBrowser3}
+                       Assert.False(f.IsDisposed)
+                       GetType(WebBrowser).GetMethod("OnDocumentCompleted", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(navegador, {New WebBrowserDocumentCompletedEventArgs(Nothing)})
+                   Next
+                   Assert.True(f.IsDisposed)
+               End Sub)
+    End Sub
+
+    <Fact>
     Sub CerrarConLaSesionGuardadaBorraLaCarpetaYCierraSinLlamarAlForo()
         EnHilo(Sub()
                    Limpiar()
