@@ -981,8 +981,8 @@ lectorsys:
     End Sub
     ''' <summary>
     ''' Puts every per-category control back to "not set" before a category is read; the distance
-    ''' preset box CheckBox5 is cleared too. Clearing these boxes fires their handlers, which clear
-    ''' CheckBox11 again; that has no effect here because it is being cleared anyway.
+    ''' preset box CheckBox5 is cleared too. Clearing CheckBox6 and CheckBox9 fires their handlers,
+    ''' which clear CheckBox11 again; that has no effect here because it is being cleared anyway.
     ''' </summary>
     Private Sub funcioninicial()
         CheckBox5.Checked = False

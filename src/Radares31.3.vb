@@ -293,8 +293,8 @@ Partial Public Class Radares31
         If CheckBox6.Checked = True Then
             CheckBox6n.Checked = False
         End If
-        ' When any of CheckBox6, 7 or 8 becomes unticked, CheckBox11 is cleared. Ticking
-        ' CheckBox6n unticks CheckBox6, which in turn clears CheckBox11.
+        ' When CheckBox6 becomes unticked, CheckBox11 is cleared (CheckBox7 and 8 clear it when
+        ' ticked). Ticking CheckBox6n unticks CheckBox6, which in turn clears CheckBox11.
         If CheckBox6.Checked = False Then
             CheckBox11.Checked = False
         End If
