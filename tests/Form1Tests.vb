@@ -39,7 +39,7 @@ Public Class Form1Tests
             ";  |  Creado con SysConfigurator 2.0.1.1 por Seldelio - ObnoRio.      |",
             ";  |          www.obnorio.example  -  www.cyronia.example          |",
             ";  ---------------------------------------------------------------------"})
-        ConVentanas(Sub() f.AbrirToolStripMenuItem.PerformClick(), Sub(v) Elegir(v, Path.Combine(origen, "sys.txt")))
+        ConVentanas(Sub() f.AbrirToolStripMenuItem.PerformClick(), Sub(v) ElegirArchivo(v, Path.Combine(origen, "sys.txt")))
         Assert.Equal({"[gps]", "port=3", "baud=4800", ""}, File.ReadAllLines(Tmp("sys.tmp")))
         Assert.False(File.Exists(Tmp("sys2.tmp")))
         Assert.True(f.btnBrowseFolders.Visible)
@@ -47,7 +47,7 @@ Public Class Form1Tests
     End Sub
 
     ''' <summary>Types the path into an open-file window and presses its Open button.</summary>
-    Friend Shared Sub Elegir(v As Form, ruta As String)
+    Friend Shared Sub ElegirArchivo(v As Form, ruta As String)
         Dim controles = Todos(v)
         controles.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = ruta
         controles.OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = "Open").PerformClick()
@@ -104,7 +104,7 @@ Public Class Form1Tests
         Dim vistas = CrearSys(f, destino)
         Assert.Contains(vistas, Function(v) EsMensaje(v) AndAlso TextoMensaje(v).StartsWith("El archivo sys.txt se ha creado"))
         Dim texto = File.ReadAllText(Path.Combine(destino, "sys.txt"))
-        Assert.Contains("[gps]" & vbCrLf.Substring(1), texto.Replace(vbCr, ""))
+        Assert.Contains("[gps]" & vbLf & "port=""3""", texto.Replace(vbCr, ""))
         Assert.True(texto.IndexOf("[gps]") < texto.IndexOf("[power]"))
         Assert.Contains("backlight_day=""80""", texto)
         f.Close()
