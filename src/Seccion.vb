@@ -58,22 +58,18 @@ Public Class Seccion
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        If File.Exists(rutrabajo) Then
-            My.Computer.FileSystem.DeleteFile(rutrabajo)
-        End If
+        Dim escritas As Integer = 0
         Dim sw As New StreamWriter(rutrabajo, False)
         sw.WriteLine("[" & seccion & "]")
         For Each Texto As String In TextBox1.Lines
-            If Texto <> "" Then sw.WriteLine(Texto)
+            If Texto <> "" Then
+                sw.WriteLine(Texto)
+                escritas += 1
+            End If
         Next
         sw.Close()
-        ' With only the header written, the second ReadLine returns Nothing and the empty fragment
-        ' is deleted.
-        Dim sr As New StreamReader(rutrabajo)
-        Linea = sr.ReadLine()
-        Linea = sr.ReadLine()
-        sr.Close()
-        If Linea = "" Then
+        ' A fragment holding only its header adds nothing, so it is deleted.
+        If escritas = 0 Then
             My.Computer.FileSystem.DeleteFile(rutrabajo)
         End If
         Me.Close()
