@@ -853,14 +853,14 @@ Saltar1:
         'Advertir al %
         If CheckBox15.Checked = True Then
             ' One percentage feeds both tolerance keys. The fallback below checks sys.tmp for
-            ' speedwarn_alt_tolerance, not for speedwarn_tolerance.
+            ' speedwarn_tolerance, the key that the load reads.
             Escribir.WriteLine("speedwarn_alt_tolerance=" & Chr(34) & ComboBox15.Text & Chr(34))
             Escribir.WriteLine("speedwarn_tolerance=" & Chr(34) & ComboBox15.Text & Chr(34))
             Escribir.Flush() 'Carga la línea
         Else
-            Posicion = InStr(SysTXT, "speedwarn_alt_tolerance=", vbTextCompare)
+            Posicion = InStr(SysTXT, "speedwarn_tolerance=", vbTextCompare)
             If Not Posicion = 0 Then
-                Posicion = InStr(SysTXT, ";speedwarn_alt_tolerance=", vbTextCompare)
+                Posicion = InStr(SysTXT, ";speedwarn_tolerance=", vbTextCompare)
                 If Posicion = 0 Then
                     Escribir.WriteLine(";speedwarn_alt_tolerance=" & Chr(34) & ComboBox15.Text & Chr(34))
                     Escribir.WriteLine(";speedwarn_tolerance=" & Chr(34) & ComboBox15.Text & Chr(34))

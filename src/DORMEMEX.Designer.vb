@@ -231,7 +231,7 @@ Partial Class DORMEMEX
         '
         Me.ComboBox4n.ForeColor = System.Drawing.Color.Purple
         Me.ComboBox4n.FormattingEnabled = True
-        Me.ComboBox4n.Items.AddRange(New Object() {"TA", "TeleAtlas", "NQ", "NavteQ", "OT", "Otro", "Regional"})
+        Me.ComboBox4n.Items.AddRange(New Object() {"TA", "TeleAtlas", "NQ", "NavteQ", "OT"})
         Me.ComboBox4n.Location = New System.Drawing.Point(119, 264)
         Me.ComboBox4n.Name = "ComboBox4n"
         Me.ComboBox4n.Size = New System.Drawing.Size(182, 21)
@@ -273,7 +273,7 @@ Partial Class DORMEMEX
         '
         Me.ComboBox4o.ForeColor = System.Drawing.Color.Purple
         Me.ComboBox4o.FormattingEnabled = True
-        Me.ComboBox4o.Items.AddRange(New Object() {"TA", "TeleAtlas", "NQ", "NavteQ", "OT", "Otro", "Regional"})
+        Me.ComboBox4o.Items.AddRange(New Object() {"TA", "TeleAtlas", "NQ", "NavteQ", "OT"})
         Me.ComboBox4o.Location = New System.Drawing.Point(119, 294)
         Me.ComboBox4o.Name = "ComboBox4o"
         Me.ComboBox4o.Size = New System.Drawing.Size(182, 21)

@@ -1200,34 +1200,38 @@ resto4:
     End Sub
 
     ''' <summary>
-    ''' For each slot 1 to 10 that has no slot file yet, this builds one from extprograms.tmp. It
-    ''' copies every line containing that slot's name/path/param/icon key, commented lines included.
-    ''' Slots already edited keep their own file.
+    ''' For each slot 1 to 10 that has no slot file yet, this builds one from extprograms.tmp or,
+    ''' before an Accept has written that file, from sys.tmp, the order lecturaEspecial reads them
+    ''' in. It copies every [extprograms] line containing that slot's name/path/param/icon key,
+    ''' commented lines included. Slots already edited keep their own file.
     ''' </summary>
     Private Sub FuncionRecopilacion()
         Dim I As Integer = 1
-        Dim elimina As String
+        Dim elimina As String, origen As String = rutrabajo0, enSeccion As Boolean
+        If Not File.Exists(origen) Then origen = rusystxt
         Do While I <= 10
             rutatmp = System.IO.Path.GetTempPath & "sysconfigurator\extprograms" & I & ".tmp"
             If File.Exists(rutatmp) Then
-            ElseIf File.Exists(rutrabajo0) Then
-                Dim ultra0 As StreamReader = New StreamReader(rutrabajo0)
-                Dim ultra1 As StreamReader = New StreamReader(rutrabajo0)
-                Dim ultra2 As StreamReader = New StreamReader(rutrabajo0)
-                Dim ultra3 As StreamReader = New StreamReader(rutrabajo0)
+            ElseIf File.Exists(origen) Then
+                Dim ultra0 As StreamReader = New StreamReader(origen)
+                Dim ultra1 As StreamReader = New StreamReader(origen)
+                Dim ultra2 As StreamReader = New StreamReader(origen)
+                Dim ultra3 As StreamReader = New StreamReader(origen)
 
-                ' A header-only file is created even when extprograms.tmp holds nothing for the
+                ' A header-only file is created even when the file read holds nothing for the
                 ' slot. The merge in Button2_Click skips the header, so such a file adds no lines.
                 Dim escribeproxima As StreamWriter = New StreamWriter(rutatmp, False) 'Creamos el archivo
                 escribeproxima.WriteLine("[extprograms]") 'El valor False es para que la siguiente ejecucón sobreescriba el archivo que existe
                 escribeproxima.Flush() 'Limpiamos el buffer     
+                enSeccion = False
                 Linea = ultra0.ReadLine()
                 Do While Linea IsNot Nothing
+                    If InStr(Linea, "[", CompareMethod.Text) <> 0 Then enSeccion = (InStr(Linea, "[extprograms]", CompareMethod.Text) <> 0)
                     ' The '=' must follow the slot number directly, so "name1=" does not match
                     ' "name10=".
                     elimina = "name" & I & "="
                     Posicion1 = InStr(Linea, elimina, CompareMethod.Text)
-                    If Posicion1 = 0 Then
+                    If Posicion1 = 0 OrElse Not enSeccion Then
                     Else
                         escribeproxima.WriteLine(Linea)
                         escribeproxima.Flush() 'Limpiamos el buffer  
@@ -1235,11 +1239,13 @@ resto4:
                     Linea = ultra0.ReadLine()
                 Loop
                 ultra0.Close()
+                enSeccion = False
                 Linea = ultra1.ReadLine()
                 Do While Linea IsNot Nothing
+                    If InStr(Linea, "[", CompareMethod.Text) <> 0 Then enSeccion = (InStr(Linea, "[extprograms]", CompareMethod.Text) <> 0)
                     elimina = "path" & I & "="
                     Posicion1 = InStr(Linea, elimina, CompareMethod.Text)
-                    If Posicion1 = 0 Then
+                    If Posicion1 = 0 OrElse Not enSeccion Then
                     Else
                         escribeproxima.WriteLine(Linea)
                         escribeproxima.Flush() 'Limpiamos el buffer  
@@ -1247,11 +1253,13 @@ resto4:
                     Linea = ultra1.ReadLine()
                 Loop
                 ultra1.Close()
+                enSeccion = False
                 Linea = ultra2.ReadLine()
                 Do While Linea IsNot Nothing
+                    If InStr(Linea, "[", CompareMethod.Text) <> 0 Then enSeccion = (InStr(Linea, "[extprograms]", CompareMethod.Text) <> 0)
                     elimina = "param" & I & "="
                     Posicion1 = InStr(Linea, elimina, CompareMethod.Text)
-                    If Posicion1 = 0 Then
+                    If Posicion1 = 0 OrElse Not enSeccion Then
                     Else
                         escribeproxima.WriteLine(Linea)
                         escribeproxima.Flush() 'Limpiamos el buffer  
@@ -1259,11 +1267,13 @@ resto4:
                     Linea = ultra2.ReadLine()
                 Loop
                 ultra2.Close()
+                enSeccion = False
                 Linea = ultra3.ReadLine()
                 Do While Linea IsNot Nothing
+                    If InStr(Linea, "[", CompareMethod.Text) <> 0 Then enSeccion = (InStr(Linea, "[extprograms]", CompareMethod.Text) <> 0)
                     elimina = "icon" & I & "="
                     Posicion1 = InStr(Linea, elimina, CompareMethod.Text)
-                    If Posicion1 = 0 Then
+                    If Posicion1 = 0 OrElse Not enSeccion Then
                     Else
                         escribeproxima.WriteLine(Linea)
                         escribeproxima.Flush() 'Limpiamos el buffer  

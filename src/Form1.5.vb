@@ -541,6 +541,7 @@ Partial Public Class Form1
 
 
             'Preguntamos en que ruta guardarlo
+            archivo = ""
             If FolderBrowserDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 archivo = FolderBrowserDialog1.SelectedPath & "\licencia"
                 Dim lic As New StreamWriter(archivo, False)

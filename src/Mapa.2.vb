@@ -18,10 +18,9 @@ Partial Public Class Mapa
         ' below depends on this when a closing quote is missing.
         On Error Resume Next
         Dim Registro, ruta As String
-        ' The working copy is used first. If neither file exists, the form keeps all its designer
-        ' defaults. The final Else Exit Sub belongs to the inner If, so it runs only when both
-        ' files are missing.
-        If System.IO.File.Exists(rutrabajo) Then ruta = rutrabajo Else If System.IO.File.Exists(rusystxt) Then ruta = rusystxt Else Exit Sub
+        ' The working copy is used first. If neither file exists, the first group keeps its
+        ' designer defaults and loading goes on with the second group, read from rutrabajo2.
+        If System.IO.File.Exists(rutrabajo) Then ruta = rutrabajo Else If System.IO.File.Exists(rusystxt) Then ruta = rusystxt Else GoTo SegundaParte
         ' There is one reader per setting so that every scan starts again at the first line. A
         ' single shared reader would be at end of file after the first loop, and every later key
         ' would be missed. Because of this, the order of keys in the file does not matter. The key
@@ -640,9 +639,9 @@ Partial Public Class Mapa
         objReadernightmode7.Close()
 
         ' The second group of settings comes from a second working file, falling back to the same
-        ' system file as before. Leaving here keeps every value already filled above. The first
-        ' part needed rutrabajo or rusystxt to exist, so this exit is reached only when rutrabajo2
-        ' and rusystxt are both missing.
+        ' system file as before. Leaving here keeps every value already filled above. This exit is
+        ' reached only when rutrabajo2 and rusystxt are both missing.
+SegundaParte:
         If System.IO.File.Exists(rutrabajo2) Then ruta = rutrabajo2 Else If System.IO.File.Exists(rusystxt) Then ruta = rusystxt Else Exit Sub
         ' Two readers again, so each of the two scans starts at the first line.
         Dim objReaderPoiswitch As New System.IO.StreamReader(ruta)

@@ -842,7 +842,7 @@ Partial Public Class Mapa
     End Sub
 
     ''' <summary>
-    ''' CheckBox7 is part of the CheckBox25 preset even though ComboBox7 does not tick it.
+    ''' CheckBox7 is part of the CheckBox25 preset, and ComboBox7 ticks it too.
     ''' </summary>
     Private Sub CheckBox7_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox7.CheckedChanged
         If CheckBox7.Checked = False Then

@@ -333,10 +333,14 @@ Public Class TTS
                 If Posicion = 0 Then
                     'nada
                 Else
-                    ' Unlike the other keys, the value is assumed to be quoted. "priority=" is 9
-                    ' characters and +10 skips the opening quote, so priority="HIGH" gives "HIGH".
-                    Linea = Mid$(Linea, InStrRev(Linea, "priority=") + 10)
-                    Linea = Mid$(Linea, 1, InStrRev(Linea, """") - 1)
+                    ' As for the other keys, priority=HIGH and priority="HIGH" both give "HIGH".
+                    Posicion1 = InStr(Linea, "priority=" & """")
+                    If Posicion1 = 0 Then
+                        Linea = Mid$(Linea, InStrRev(Linea, "priority=") + 9)
+                    Else
+                        Linea = Mid$(Linea, InStrRev(Linea, "priority=" & """") + 10)
+                        Linea = Mid$(Linea, 1, InStrRev(Linea, """") - 1)
+                    End If
                     CheckBox9.Checked = True
 
                     ' Option Compare Text makes these cases case-insensitive, so "high" also

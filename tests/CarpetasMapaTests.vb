@@ -27,6 +27,19 @@ Public Class CarpetasMapaTests
     End Sub
 
     <Fact>
+    Sub MapaSinMapNiSysTmpVuelveAMostrarLaRutaDeMapaGuardada()
+        Limpiar()
+        Dim f = Abrir(New Mapa())
+        Elegir(f.ComboBox30, 1)
+        f.Button2.PerformClick()
+        Dim otra = Abrir(New Mapa())
+        Assert.Equal("%SDCARD%\iGO8", otra.ComboBox30.Text)
+        Assert.True(otra.CheckBox30.Checked)
+        otra.Button2.PerformClick()
+        Assert.Contains("1="",map_ta,\%SDCARD%\iGO8,,""", File.ReadAllLines(Tmp("switchmap.tmp")))
+    End Sub
+
+    <Fact>
     Sub RutasCargaEscribeFoldersYAlVolverMuestraLoGuardado()
         Limpiar("0")
         Escribir("sys.tmp", "[folders]", "app=""\SD\iGO\iGO.exe""", "content=""\SD\iGO\content""")
@@ -93,5 +106,38 @@ Public Class CarpetasMapaTests
         Assert.Contains("path1=""\SD\m.exe""", externos)
         Assert.Contains("Mapchanger.tmp", Directory.GetFiles(Carpeta).Select(Function(r) Path.GetFileName(r)))
         Assert.Contains("ExeName=""\SD\iGO\iGO.exe""", File.ReadAllLines(Tmp("Mapchanger.tmp")))
+    End Sub
+
+    <Fact>
+    Sub DormemexGuardaLosProgramasDeSysTmpQueNoSeMostraron()
+        Limpiar()
+        Dim principal = Abrir(New Form1())
+        principal.NuevoToolStripMenuItem.PerformClick()
+        Escribir("sys.tmp", "[extprograms]", "name1=""Radar""", "path1=""\SD\radar.exe""", "name2=""Music""", "path2=""\SD\music.exe""", "[otra]", "name3=""Fuera""")
+        Dim f = Abrir(New DORMEMEX())
+        f.TextBox5a.Text = "Radar2"
+        ConVentanas(Sub() f.Button2.PerformClick(), AddressOf Aceptar)
+        Dim otra = Abrir(New DORMEMEX())
+        Elegir(otra.ComboBox0, 1)
+        Assert.Equal({"Music", "\SD\music.exe"}, {otra.TextBox5a.Text, otra.ComboBox5b.Text})
+        ConVentanas(Sub() otra.Button2.PerformClick(), AddressOf Aceptar)
+        Assert.DoesNotContain("name3=""Fuera""", File.ReadAllLines(Tmp("extprograms.tmp")))
+        Dim destino = Path.Combine(Path.GetTempPath(), "crear-dormemex")
+        If Directory.Exists(destino) Then Directory.Delete(destino, True)
+        Form1Tests.CrearSys(principal, destino)
+        Dim lineas = File.ReadAllLines(Path.Combine(destino, "sys.txt"))
+        Assert.Contains("name1=""Radar2""", lineas)
+        Assert.Contains("name2=""Music""", lineas)
+        Assert.Contains("path2=""\SD\music.exe""", lineas)
+        principal.Close()
+    End Sub
+
+    <Fact>
+    Sub DormemexEnInglesNombraCadaMapaUnaVez()
+        Limpiar("0")
+        Dim f = Abrir(New DORMEMEX())
+        For Each lista In {f.ComboBox4t, f.ComboBox4n, f.ComboBox4o}
+            Assert.Equal({"TA", "TeleAtlas", "NQ", "NavteQ", "OT", "Other", "Regional"}, lista.Items.Cast(Of String)())
+        Next
     End Sub
 End Class

@@ -44,6 +44,17 @@ Public Class DialogosTests
     End Sub
 
     <Fact>
+    Sub AdvertenciasDesmarcadaComentaLaToleranciaDeSysTmp()
+        Limpiar()
+        Escribir("sys.tmp", "[warning]", "speedwarn_tolerance=""105""")
+        Dim f = Abrir(New Advertencias())
+        Assert.Equal("105", f.ComboBox15.Text)
+        f.CheckBox15.Checked = False
+        ConVentanas(Sub() f.Button2.PerformClick(), AddressOf Aceptar)
+        Assert.Contains(";speedwarn_tolerance=""105""", File.ReadAllLines(Tmp("warning.tmp")))
+    End Sub
+
+    <Fact>
     Sub NavegacionEscribeNavigationFeatureYSmartzoom()
         Limpiar()
         Escribir("sys.tmp", "[navigation]", "gps_pos_to_road=""1""", "[feature]", "text_guidance=""1""", "[smartzoom]", "maxzoom=""500""")
@@ -107,5 +118,15 @@ Public Class DialogosTests
         Dim lineas = File.ReadAllLines(Tmp("tts.tmp"))
         Assert.Contains("tts_buffer=""32768""", lineas)
         Assert.Contains("priority=""HIGH""", lineas)
+    End Sub
+
+    <Fact>
+    Sub TtsLeeLaPrioridadSinComillas()
+        Limpiar()
+        Escribir("sys.tmp", "[tts]", "priority=HIGH")
+        Dim f = Abrir(New TTS())
+        Assert.Equal("Alta", f.ComboBox9.Text)
+        ConVentanas(Sub() f.Button2.PerformClick(), AddressOf Aceptar)
+        Assert.Contains("priority=""HIGH""", File.ReadAllLines(Tmp("tts.tmp")))
     End Sub
 End Class
