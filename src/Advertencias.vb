@@ -352,12 +352,12 @@ Public Class Advertencias
                         End Select
                         Posicion2 = InStr(Linea, ",", vbTextCompare)
                         If Posicion2 = 0 Then
+                            CheckBox16.Checked = True
                             Exit Do
                         Else
                             Linea = Mid(Linea, 1, InStrRev(Linea, ",", , CompareMethod.Text) - 1)
-                            ' CheckBox16 is ticked only while a comma is still found. A value
-                            ' holding a single pair, such as "90:500", fills its combo but leaves
-                            ' CheckBox16 as it was.
+                            ' CheckBox16 is ticked on every pass, so a value holding a single
+                            ' pair, such as "90:500", also ticks it.
                             CheckBox16.Checked = True
                         End If
                     Loop
@@ -1023,7 +1023,7 @@ Saltar1:
                 If Not Posicion = 0 Then
                     Posicion2 = InStr(Linea, ";Speedcam_snap_distance=", vbTextCompare)
                     If Posicion2 = 0 Then
-                        Linea = Replace(Linea, "Speedcam_snap_distance=", ";Speedcam_snap_distance=")
+                        Linea = Replace(Linea, "Speedcam_snap_distance=", ";Speedcam_snap_distance=", , , CompareMethod.Text)
                         n = 1
                     End If
                 End If
@@ -1032,7 +1032,7 @@ Saltar1:
                 If Not Posicion = 0 Then
                     Posicion2 = InStr(Linea, ";Speedcam_max_lookahead=", vbTextCompare)
                     If Posicion2 = 0 Then
-                        Linea = Linea.Replace("Speedcam_max_lookahead=", ";Speedcam_max_lookahead=")
+                        Linea = Replace(Linea, "Speedcam_max_lookahead=", ";Speedcam_max_lookahead=", , , CompareMethod.Text)
                         n = 1
                     End If
                 End If
