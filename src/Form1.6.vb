@@ -233,9 +233,8 @@ Partial Public Class Form1
             f.ShowDialog()
         End If
 
-        ' Unlike the other handlers, this one leaves out code 2, so with Idioma 2 this button
-        ' opens nothing.
-        If Idioma = 0 Then
+        ' Codes 0 and 2 share a branch here, as in the other handlers.
+        If Idioma = 0 Or Idioma = 2 Then
             Dim f As New Iniciando()
             f.ShowDialog()
         End If
