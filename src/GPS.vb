@@ -293,7 +293,7 @@ siguiente_linea6:
 
             ' Linea is text compared with a number, so it is converted first. Only a value that
             ' converts to 0 ticks CheckBox5, and nothing here ever unticks it.
-            If Linea = 0 Then
+            If IsNumeric(Linea) AndAlso CDbl(Linea) = 0 Then
                 CheckBox5.Checked = True
                 GoTo siguiente_linea7
             End If
