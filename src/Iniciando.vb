@@ -597,10 +597,15 @@ Nexttu:
             '''''''''''''''''''''''''''''''''
             Posicion = InStr(Linea, "type=")
             If Posicion <> 0 Then
-                ' Only the quoted form is handled. 6 skips type=" and the next line drops the
-                ' closing quote, e.g. `type="asus"` gives `asus`.
-                Linea = Mid(Linea, InStrRev(Linea, "type=") + 6)
-                Linea = Mid(Linea, 1, InStrRev(Linea, """") - 1)
+                Posicion1 = InStr(Linea, "type=" & """")
+                If Posicion1 <> 0 Then
+                    ' 6 skips type=" and the next line drops the closing quote, e.g.
+                    ' `type="asus"` gives `asus`. In the unquoted form, 5 skips type=.
+                    Linea = Mid(Linea, InStrRev(Linea, "type=" & """") + 6)
+                    Linea = Mid(Linea, 1, InStrRev(Linea, """") - 1)
+                Else
+                    Linea = Mid(Linea, InStrRev(Linea, "type=") + 5)
+                End If
                 ComboBox8.Text = Linea
                 CheckBox8.Checked = True
             End If
