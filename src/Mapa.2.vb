@@ -57,11 +57,11 @@ Partial Public Class Mapa
         ' The loop always reads to end of file with no early exit. An empty line contains no key
         ' and is passed over.
         Do Until Linea Is Nothing
-            ' Registro is the line up to and including its last semicolon, and only ";" counts as
-            ' a comment. ";3d_max_zfar=5" gives ";" and is skipped. ";a;b" gives ";a;" and "  ;x"
-            ' gives "  ;", so those lines are still parsed. A line with no semicolon gives "" and
+            ' Registro is the first character of the line after any leading white space, and a
+            ' line starting with ";" is a comment. ";3d_max_zfar=5", ";a;b" and "  ;x" all give
+            ' ";" and are skipped. Any other line is parsed, and a blank line gives "" and
             ' is parsed.
-            Registro = Mid(Linea, 1, InStrRev(Linea, ";", -1, CompareMethod.Text) + 0)
+            Registro = Mid(Linea.TrimStart(), 1, 1)
             If Registro = ";" Then
             Else
                 ' The key is matched anywhere in the line, ignoring case, so a longer key that
@@ -101,7 +101,7 @@ Partial Public Class Mapa
         objReaderfake_max.Close()
         Linea = objReaderpois_max.ReadLine()
         Do Until Linea Is Nothing
-            Registro = Mid(Linea, 1, InStrRev(Linea, ";", -1, CompareMethod.Text) + 0)
+            Registro = Mid(Linea.TrimStart(), 1, 1)
             If Registro = ";" Then
             Else
                 Posicion = InStr(Linea, "3d_zfar_horizon_ratio=", CompareMethod.Text)
@@ -123,7 +123,7 @@ Partial Public Class Mapa
         objReaderpois_max.Close()
         Linea = objReader3dztimes.ReadLine()
         Do Until Linea Is Nothing
-            Registro = Mid(Linea, 1, InStrRev(Linea, ";", -1, CompareMethod.Text) + 0)
+            Registro = Mid(Linea.TrimStart(), 1, 1)
             If Registro = ";" Then
             Else
                 Posicion = InStr(Linea, "roadblockicon_maxzoom=", CompareMethod.Text)
@@ -145,7 +145,7 @@ Partial Public Class Mapa
         objReader3dztimes.Close()
         Linea = objReader3dmaxtilt.ReadLine()
         Do Until Linea Is Nothing
-            Registro = Mid(Linea, 1, InStrRev(Linea, ";", -1, CompareMethod.Text) + 0)
+            Registro = Mid(Linea.TrimStart(), 1, 1)
             If Registro = ";" Then
             Else
                 Posicion = InStr(Linea, "3d_max_tiltlevel=", CompareMethod.Text)
@@ -167,7 +167,7 @@ Partial Public Class Mapa
         objReader3dmaxtilt.Close()
         Linea = objReader3dminzoom.ReadLine()
         Do Until Linea Is Nothing
-            Registro = Mid(Linea, 1, InStrRev(Linea, ";", -1, CompareMethod.Text) + 0)
+            Registro = Mid(Linea.TrimStart(), 1, 1)
             If Registro = ";" Then
             Else
                 Posicion = InStr(Linea, "3d_min_zoomlevel=", CompareMethod.Text)
@@ -189,7 +189,7 @@ Partial Public Class Mapa
         objReader3dminzoom.Close()
         Linea = objReader3dmaxzoom.ReadLine()
         Do Until Linea Is Nothing
-            Registro = Mid(Linea, 1, InStrRev(Linea, ";", -1, CompareMethod.Text) + 0)
+            Registro = Mid(Linea.TrimStart(), 1, 1)
             If Registro = ";" Then
             Else
                 Posicion = InStr(Linea, "3d_max_zoomlevel=", CompareMethod.Text)
@@ -211,7 +211,7 @@ Partial Public Class Mapa
         objReader3dmaxzoom.Close()
         Linea = objReader3dmaxrange.ReadLine()
         Do Until Linea Is Nothing
-            Registro = Mid(Linea, 1, InStrRev(Linea, ";", -1, CompareMethod.Text) + 0)
+            Registro = Mid(Linea.TrimStart(), 1, 1)
             If Registro = ";" Then
             Else
                 Posicion = InStr(Linea, "3d_max_zfar=", CompareMethod.Text)
@@ -234,7 +234,7 @@ Partial Public Class Mapa
 
         Linea = objReader3dscale.ReadLine()
         Do Until Linea Is Nothing
-            Registro = Mid(Linea, 1, InStrRev(Linea, ";", -1, CompareMethod.Text) + 0)
+            Registro = Mid(Linea.TrimStart(), 1, 1)
             If Registro = ";" Then
             Else
                 Posicion = InStr(Linea, "3d_scale_carmodel=", CompareMethod.Text)
@@ -257,7 +257,7 @@ Partial Public Class Mapa
 
         Linea = objReader3dsizemin.ReadLine()
         Do Until Linea Is Nothing
-            Registro = Mid(Linea, 1, InStrRev(Linea, ";", -1, CompareMethod.Text) + 0)
+            Registro = Mid(Linea.TrimStart(), 1, 1)
             If Registro = ";" Then
             Else
                 Posicion = InStr(Linea, "3dcarsizemin=", CompareMethod.Text)
@@ -279,7 +279,7 @@ Partial Public Class Mapa
         objReader3dsizemin.Close()
         Linea = objReader3dsizemin1.ReadLine()
         Do Until Linea Is Nothing
-            Registro = Mid(Linea, 1, InStrRev(Linea, ";", -1, CompareMethod.Text) + 0)
+            Registro = Mid(Linea.TrimStart(), 1, 1)
             If Registro = ";" Then
             Else
                 Posicion = InStr(Linea, "3dcarsizemax=", CompareMethod.Text)
@@ -301,7 +301,7 @@ Partial Public Class Mapa
         objReader3dsizemin1.Close()
         Linea = objReader3dsizemax.ReadLine()
         Do Until Linea Is Nothing
-            Registro = Mid(Linea, 1, InStrRev(Linea, ";", -1, CompareMethod.Text) + 0)
+            Registro = Mid(Linea.TrimStart(), 1, 1)
             If Registro = ";" Then
             Else
                 Posicion = InStr(Linea, "3dcarsizemul=", CompareMethod.Text)
@@ -323,7 +323,7 @@ Partial Public Class Mapa
         objReader3dsizemax.Close()
         Linea = objReader3dsizemax1.ReadLine()
         Do Until Linea Is Nothing
-            Registro = Mid(Linea, 1, InStrRev(Linea, ";", -1, CompareMethod.Text) + 0)
+            Registro = Mid(Linea.TrimStart(), 1, 1)
             If Registro = ";" Then
             Else
                 Posicion = InStr(Linea, "auto_nightmode=", CompareMethod.Text)
@@ -351,7 +351,7 @@ Partial Public Class Mapa
 
         Linea = objReader3dsizemul.ReadLine()
         Do Until Linea Is Nothing
-            Registro = Mid(Linea, 1, InStrRev(Linea, ";", -1, CompareMethod.Text) + 0)
+            Registro = Mid(Linea.TrimStart(), 1, 1)
             If Registro = ";" Then
             Else
                 Posicion = InStr(Linea, "minimum_zoom_amount=", CompareMethod.Text)
@@ -374,7 +374,7 @@ Partial Public Class Mapa
 
         Linea = objReader3dsizemul1.ReadLine()
         Do Until Linea Is Nothing
-            Registro = Mid(Linea, 1, InStrRev(Linea, ";", -1, CompareMethod.Text) + 0)
+            Registro = Mid(Linea.TrimStart(), 1, 1)
             If Registro = ";" Then
             Else
                 Posicion = InStr(Linea, "minimum_tilt_amount=", CompareMethod.Text)
@@ -396,7 +396,7 @@ Partial Public Class Mapa
         objReader3dsizemul1.Close()
         Linea = objReadernightmode.ReadLine()
         Do Until Linea Is Nothing
-            Registro = Mid(Linea, 1, InStrRev(Linea, ";", -1, CompareMethod.Text) + 0)
+            Registro = Mid(Linea.TrimStart(), 1, 1)
             If Registro = ";" Then
             Else
                 Posicion = InStr(Linea, "minimum_rotate_amount=", CompareMethod.Text)
@@ -418,7 +418,7 @@ Partial Public Class Mapa
         objReadernightmode.Close()
         Linea = objReadernightmode2.ReadLine()
         Do Until Linea Is Nothing
-            Registro = Mid(Linea, 1, InStrRev(Linea, ";", -1, CompareMethod.Text) + 0)
+            Registro = Mid(Linea.TrimStart(), 1, 1)
             If Registro = ";" Then
             Else
                 Posicion = InStr(Linea, "3d_default_tiltlevel=", CompareMethod.Text)
@@ -440,7 +440,7 @@ Partial Public Class Mapa
         objReadernightmode2.Close()
         Linea = objReadernightmode3.ReadLine()
         Do Until Linea Is Nothing
-            Registro = Mid(Linea, 1, InStrRev(Linea, ";", -1, CompareMethod.Text) + 0)
+            Registro = Mid(Linea.TrimStart(), 1, 1)
             If Registro = ";" Then
             Else
                 Posicion = InStr(Linea, "tiltfactor=", CompareMethod.Text)
@@ -462,7 +462,7 @@ Partial Public Class Mapa
         objReadernightmode3.Close()
         Linea = objReadernightmode4.ReadLine()
         Do Until Linea Is Nothing
-            Registro = Mid(Linea, 1, InStrRev(Linea, ";", -1, CompareMethod.Text) + 0)
+            Registro = Mid(Linea.TrimStart(), 1, 1)
             If Registro = ";" Then
             Else
                 Posicion = InStr(Linea, "rotfactor=", CompareMethod.Text)
@@ -484,7 +484,7 @@ Partial Public Class Mapa
         objReadernightmode4.Close()
         Linea = objReadernightmode5.ReadLine()
         Do Until Linea Is Nothing
-            Registro = Mid(Linea, 1, InStrRev(Linea, ";", -1, CompareMethod.Text) + 0)
+            Registro = Mid(Linea.TrimStart(), 1, 1)
             If Registro = ";" Then
             Else
                 Posicion = InStr(Linea, "poi_distant_distance=", CompareMethod.Text)
@@ -506,7 +506,7 @@ Partial Public Class Mapa
         objReadernightmode5.Close()
         Linea = objReadernightmode6.ReadLine()
         Do Until Linea Is Nothing
-            Registro = Mid(Linea, 1, InStrRev(Linea, ";", -1, CompareMethod.Text) + 0)
+            Registro = Mid(Linea.TrimStart(), 1, 1)
             If Registro = ";" Then
             Else
                 Posicion = InStr(Linea, "set_max_bubble_labels=", CompareMethod.Text)
@@ -528,7 +528,7 @@ Partial Public Class Mapa
         objReadernightmode6.Close()
         Linea = objReaderspeedcamvisi.ReadLine()
         Do Until Linea Is Nothing
-            Registro = Mid(Linea, 1, InStrRev(Linea, ";", -1, CompareMethod.Text) + 0)
+            Registro = Mid(Linea.TrimStart(), 1, 1)
             If Registro = ";" Then
             Else
                 Posicion = InStr(Linea, "speedcam_visibility=", CompareMethod.Text)
@@ -550,7 +550,7 @@ Partial Public Class Mapa
         objReaderspeedcamvisi.Close()
         Linea = objReadertilt.ReadLine()
         Do Until Linea Is Nothing
-            Registro = Mid(Linea, 1, InStrRev(Linea, ";", -1, CompareMethod.Text) + 0)
+            Registro = Mid(Linea.TrimStart(), 1, 1)
             If Registro = ";" Then
             Else
                 Posicion = InStr(Linea, "shapes_in_2d=", CompareMethod.Text)
@@ -573,7 +573,7 @@ Partial Public Class Mapa
         objReadertilt.Close()
         Linea = objReaderrot.ReadLine()
         Do Until Linea Is Nothing
-            Registro = Mid(Linea, 1, InStrRev(Linea, ";", -1, CompareMethod.Text) + 0)
+            Registro = Mid(Linea.TrimStart(), 1, 1)
             If Registro = ";" Then
             Else
                 Posicion = InStr(Linea, "poi_labels=", CompareMethod.Text)
@@ -595,7 +595,7 @@ Partial Public Class Mapa
         objReaderrot.Close()
         Linea = objReaderminzoom.ReadLine()
         Do Until Linea Is Nothing
-            Registro = Mid(Linea, 1, InStrRev(Linea, ";", -1, CompareMethod.Text) + 0)
+            Registro = Mid(Linea.TrimStart(), 1, 1)
             If Registro = ";" Then
             Else
                 Posicion = InStr(Linea, "enable_rotated_move=", CompareMethod.Text)
@@ -617,7 +617,7 @@ Partial Public Class Mapa
         objReaderminzoom.Close()
         Linea = objReadernightmode7.ReadLine()
         Do Until Linea Is Nothing
-            Registro = Mid(Linea, 1, InStrRev(Linea, ";", -1, CompareMethod.Text) + 0)
+            Registro = Mid(Linea.TrimStart(), 1, 1)
             If Registro = ";" Then
             Else
                 Posicion = InStr(Linea, "sieve_mode=", CompareMethod.Text)
@@ -649,7 +649,7 @@ SegundaParte:
 
         Linea = objReaderPoiswitch.ReadLine()
         Do Until Linea Is Nothing
-            Registro = Mid(Linea, 1, InStrRev(Linea, ";", -1, CompareMethod.Text) + 0)
+            Registro = Mid(Linea.TrimStart(), 1, 1)
             If Registro = ";" Then
             Else
                 ' This entry has no key= form. The match is on the text =",map_ta,\ anywhere in
@@ -674,7 +674,7 @@ SegundaParte:
 
         Linea = objReaderPoiswitch1.ReadLine()
         Do Until Linea Is Nothing
-            Registro = Mid(Linea, 1, InStrRev(Linea, ";", -1, CompareMethod.Text) + 0)
+            Registro = Mid(Linea.TrimStart(), 1, 1)
             If Registro = ";" Then
             Else
                 ' Unlike the other 0/1 settings, this flag has no paired box. Only "1" is acted
