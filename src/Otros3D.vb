@@ -198,10 +198,15 @@ cars:
             Else
                 Posicion = InStr(Linea, "work_dir=", CompareMethod.Text)
                 If Not Posicion = Nothing Then
-                    ' work_dir= is 9 characters, and 10 also skips the opening quote, so only the
-                    ' quoted form is read.
-                    Linea = Mid(Linea, InStrRev(Linea, "work_dir=", , CompareMethod.Text) + 10)
-                    Linea = Mid(Linea, 1, InStrRev(Linea, Chr(34), , CompareMethod.Text) - 1)
+                    ' work_dir= is 9 characters, and 10 also skips the opening quote. In the
+                    ' unquoted form, 9 skips only the key and everything to the end is kept.
+                    Posicion1 = InStr(Linea, "work_dir=" + Chr(34), CompareMethod.Text)
+                    If Not Posicion1 = Nothing Then
+                        Linea = Mid(Linea, InStrRev(Linea, "work_dir=" + Chr(34), , CompareMethod.Text) + 10)
+                        Linea = Mid(Linea, 1, InStrRev(Linea, Chr(34), , CompareMethod.Text) - 1)
+                    Else
+                        Linea = Mid(Linea, InStrRev(Linea, "work_dir=", , CompareMethod.Text) + 9)
+                    End If
                     ComboBox1.Text = Linea
                 End If
             End If
@@ -215,10 +220,15 @@ cars:
             Else
                 Posicion = InStr(Linea, "mortscript=", CompareMethod.Text)
                 If Not Posicion = Nothing Then
-                    ' mortscript= is 11 characters, and 12 also skips the opening quote, so only
-                    ' the quoted form is read.
-                    Linea = Mid(Linea, InStrRev(Linea, "mortscript=", , CompareMethod.Text) + 12)
-                    Linea = Mid(Linea, 1, InStrRev(Linea, Chr(34), , CompareMethod.Text) - 1)
+                    ' mortscript= is 11 characters, and 12 also skips the opening quote. In the
+                    ' unquoted form, 11 skips only the key and everything to the end is kept.
+                    Posicion1 = InStr(Linea, "mortscript=" + Chr(34), CompareMethod.Text)
+                    If Not Posicion1 = Nothing Then
+                        Linea = Mid(Linea, InStrRev(Linea, "mortscript=" + Chr(34), , CompareMethod.Text) + 12)
+                        Linea = Mid(Linea, 1, InStrRev(Linea, Chr(34), , CompareMethod.Text) - 1)
+                    Else
+                        Linea = Mid(Linea, InStrRev(Linea, "mortscript=", , CompareMethod.Text) + 11)
+                    End If
 
                     ComboBox2.Text = Linea
                 End If
