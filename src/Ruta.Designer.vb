@@ -200,7 +200,7 @@ Partial Class Ruta
             '
             Me.ComboBox7.ForeColor = System.Drawing.Color.Purple
             Me.ComboBox7.FormattingEnabled = True
-            Me.ComboBox7.Items.AddRange(New Object() {"60", "80", "90", "100"})
+            Me.ComboBox7.Items.AddRange(New Object() {"60", "80", "90", "100", "110"})
             Me.ComboBox7.Location = New System.Drawing.Point(260, 147)
             Me.ComboBox7.Name = "ComboBox7"
             Me.ComboBox7.Size = New System.Drawing.Size(72, 21)
