@@ -55,10 +55,10 @@ Public Class Advertencias
         Do While Linea IsNot Nothing
             ' Descartamos las líneas en blanco y las comentadas (con ; al principio de la línea)
             Dim Trozo As String
-            ' Trozo is the line up to and including its last ";". A line is skipped only when that
-            ' last ";" is the first character. A line with ";" elsewhere, or with none, is still
-            ' searched, and so is a blank line, which simply never matches a key.
-            Trozo = Mid(Linea, 1, InStrRev(Linea, ";", , CompareMethod.Text) + 0)
+            ' Trozo is the first character after any leading blanks. A line is skipped only when
+            ' it is ";". Any other line is searched, and so is a blank line, which simply never
+            ' matches a key.
+            Trozo = Mid(Linea.TrimStart(), 1, 1)
             If Not Trozo = ";" Then
                 ' Matching ignores case (Option Compare Text and vbTextCompare), and the key may
                 ' appear anywhere in the line, not only at its start.
@@ -93,7 +93,7 @@ Public Class Advertencias
         Do While Linea IsNot Nothing
             ' Descartamos las líneas en blanco y las comentadas (con ; al principio de la línea)
             Dim Trozo As String
-            Trozo = Mid(Linea, 1, InStrRev(Linea, ";", , CompareMethod.Text) + 0)
+            Trozo = Mid(Linea.TrimStart(), 1, 1)
             If Not Trozo = ";" Then
                 'Mostrar Alerta
                 Posicion = InStr(Linea, "speedcam_warning=", vbTextCompare)
@@ -117,7 +117,7 @@ Public Class Advertencias
         Do While Linea IsNot Nothing
             ' Descartamos las líneas en blanco y las comentadas (con ; al principio de la línea)
             Dim Trozo As String
-            Trozo = Mid(Linea, 1, InStrRev(Linea, ";", , CompareMethod.Text) + 0)
+            Trozo = Mid(Linea.TrimStart(), 1, 1)
             If Not Trozo = ";" Then
                 Posicion = InStr(Linea, "is_spoken=", vbTextCompare)
                 If Not Posicion = 0 Then
@@ -140,7 +140,7 @@ Public Class Advertencias
         Do While Linea IsNot Nothing
             ' Descartamos las líneas en blanco y las comentadas (con ; al principio de la línea)
             Dim Trozo As String
-            Trozo = Mid(Linea, 1, InStrRev(Linea, ";", , CompareMethod.Text) + 0)
+            Trozo = Mid(Linea.TrimStart(), 1, 1)
             If Not Trozo = ";" Then
                 Posicion = InStr(Linea, "speak_tts_only=", vbTextCompare)
                 If Not Posicion = 0 Then
@@ -163,7 +163,7 @@ Public Class Advertencias
         Do While Linea IsNot Nothing
             ' Descartamos las líneas en blanco y las comentadas (con ; al principio de la línea)
             Dim Trozo As String
-            Trozo = Mid(Linea, 1, InStrRev(Linea, ";", , CompareMethod.Text) + 0)
+            Trozo = Mid(Linea.TrimStart(), 1, 1)
             If Not Trozo = ";" Then
                 Posicion = InStr(Linea, "speedcam_enabled=", vbTextCompare)
                 If Not Posicion = 0 Then
@@ -186,7 +186,7 @@ Public Class Advertencias
         Do While Linea IsNot Nothing
             ' Descartamos las líneas en blanco y las comentadas (con ; al principio de la línea)
             Dim Trozo As String
-            Trozo = Mid(Linea, 1, InStrRev(Linea, ";", , CompareMethod.Text) + 0)
+            Trozo = Mid(Linea.TrimStart(), 1, 1)
             If Not Trozo = ";" Then
                 Posicion = InStr(Linea, "approach_beep_distances=", vbTextCompare)
                 If Not Posicion = 0 Then
@@ -211,7 +211,7 @@ Public Class Advertencias
         Do While Linea IsNot Nothing
             ' Descartamos las líneas en blanco y las comentadas (con ; al principio de la línea)
             Dim Trozo As String
-            Trozo = Mid(Linea, 1, InStrRev(Linea, ";", , CompareMethod.Text) + 0)
+            Trozo = Mid(Linea.TrimStart(), 1, 1)
             If Not Trozo = ";" Then
                 Posicion = InStr(Linea, "speedcam_max_lookahead=", vbTextCompare)
                 If Not Posicion = 0 Then
@@ -237,7 +237,7 @@ Public Class Advertencias
         Do While Linea IsNot Nothing
             ' Descartamos las líneas en blanco y las comentadas (con ; al principio de la línea)
             Dim Trozo As String
-            Trozo = Mid(Linea, 1, InStrRev(Linea, ";", , CompareMethod.Text) + 0)
+            Trozo = Mid(Linea.TrimStart(), 1, 1)
             If Not Trozo = ";" Then
                 Posicion = InStr(Linea, "overspeed_sound=", vbTextCompare)
                 If Not Posicion = 0 Then
@@ -264,7 +264,7 @@ Public Class Advertencias
         Do While Linea IsNot Nothing
             ' Descartamos las líneas en blanco y las comentadas (con ; al principio de la línea)
             Dim Trozo As String
-            Trozo = Mid(Linea, 1, InStrRev(Linea, ";", , CompareMethod.Text) + 0)
+            Trozo = Mid(Linea.TrimStart(), 1, 1)
             If Not Trozo = ";" Then
                 Posicion = InStr(Linea, "speedwarn_tolerance=", vbTextCompare)
                 If Not Posicion = 0 Then
@@ -289,7 +289,7 @@ Public Class Advertencias
         Do While Linea IsNot Nothing
             ' Descartamos las líneas en blanco y las comentadas (con ; al principio de la línea)
             Dim Trozo As String
-            Trozo = Mid(Linea, 1, InStrRev(Linea, ";", , CompareMethod.Text) + 0)
+            Trozo = Mid(Linea.TrimStart(), 1, 1)
             If Not Trozo = ";" Then
                 Posicion = InStr(Linea, "warn_distances=", vbTextCompare)
                 If Not Posicion = 0 Then
@@ -385,7 +385,7 @@ Saltar:
         Do While Linea IsNot Nothing
             ' Descartamos las líneas en blanco y las comentadas (con ; al principio de la línea)
             Dim Trozo As String
-            Trozo = Mid(Linea, 1, InStrRev(Linea, ";", , CompareMethod.Text) + 0)
+            Trozo = Mid(Linea.TrimStart(), 1, 1)
             If Not Trozo = ";" Then
                 'Radares Regla
                 Posicion = InStr(Linea, "show_cat0=", vbTextCompare)
@@ -409,7 +409,7 @@ Saltar:
         Do While Linea IsNot Nothing
             ' Descartamos las líneas en blanco y las comentadas (con ; al principio de la línea)
             Dim Trozo As String
-            Trozo = Mid(Linea, 1, InStrRev(Linea, ";", , CompareMethod.Text) + 0)
+            Trozo = Mid(Linea.TrimStart(), 1, 1)
             If Not Trozo = ";" Then
                 Posicion = InStr(Linea, "show_cat1=", vbTextCompare)
                 If Not Posicion = 0 Then
@@ -432,7 +432,7 @@ Saltar:
         Do While Linea IsNot Nothing
             ' Descartamos las líneas en blanco y las comentadas (con ; al principio de la línea)
             Dim Trozo As String
-            Trozo = Mid(Linea, 1, InStrRev(Linea, ";", , CompareMethod.Text) + 0)
+            Trozo = Mid(Linea.TrimStart(), 1, 1)
             If Not Trozo = ";" Then
                 Posicion = InStr(Linea, "show_cat2=", vbTextCompare)
                 If Not Posicion = 0 Then
@@ -455,7 +455,7 @@ Saltar:
         Do While Linea IsNot Nothing
             ' Descartamos las líneas en blanco y las comentadas (con ; al principio de la línea)
             Dim Trozo As String
-            Trozo = Mid(Linea, 1, InStrRev(Linea, ";", , CompareMethod.Text) + 0)
+            Trozo = Mid(Linea.TrimStart(), 1, 1)
             If Not Trozo = ";" Then
                 Posicion = InStr(Linea, "preshow_distance_cat0=", vbTextCompare)
                 If Not Posicion = 0 Then
@@ -478,7 +478,7 @@ Saltar:
         Do While Linea IsNot Nothing
             ' Descartamos las líneas en blanco y las comentadas (con ; al principio de la línea)
             Dim Trozo As String
-            Trozo = Mid(Linea, 1, InStrRev(Linea, ";", , CompareMethod.Text) + 0)
+            Trozo = Mid(Linea.TrimStart(), 1, 1)
             If Not Trozo = ";" Then
                 Posicion = InStr(Linea, "preshow_distance_cat1=", vbTextCompare)
                 If Not Posicion = 0 Then
@@ -501,7 +501,7 @@ Saltar:
         Do While Linea IsNot Nothing
             ' Descartamos las líneas en blanco y las comentadas (con ; al principio de la línea)
             Dim Trozo As String
-            Trozo = Mid(Linea, 1, InStrRev(Linea, ";", , CompareMethod.Text) + 0)
+            Trozo = Mid(Linea.TrimStart(), 1, 1)
             If Not Trozo = ";" Then
                 Posicion = InStr(Linea, "preshow_distance_cat2=", vbTextCompare)
                 If Not Posicion = 0 Then

@@ -71,11 +71,10 @@ lecturaultra:
         Dim leesys3 As StreamReader = New StreamReader(rutatmp)
         Linea = leesys.ReadLine()
         Do While Linea IsNot Nothing
-            ' The prefix runs up to the last ';', so a line counts as commented only when its only
-            ' ';' is the first character. For example, ";x=1" gives ";" and is skipped, "x=1
-            ' ;note" gives "x=1 ;" and is parsed, and "x=1" has no ';', so the prefix is "" and
-            ' the line is parsed.
-            puntoycoma = (Mid(Linea, 1, InStrRev(Linea, ";", , CompareMethod.Text) + 0)) 'Recortamos si esta comentada la linea y buscamos la primera letra válida
+            ' The prefix is the first character after any leading blanks, so a line counts as
+            ' commented when it starts with ';'. For example, ";x=1" and " ;x=1;y" give ";" and
+            ' are skipped, while "x=1 ;note" and "x=1" are parsed.
+            puntoycoma = (Mid(Linea.TrimStart(), 1, 1)) 'Recortamos si esta comentada la linea y buscamos la primera letra válida
             If puntoycoma = ";" Then 'Si es comentada, saltamos directo
             Else
                 Posicion = InStr(Linea, "SpeedCamPath=", CompareMethod.Text)
@@ -108,7 +107,7 @@ lecturaultra:
         leesys.Close()
         Linea = leesys2.ReadLine()
         Do While Linea IsNot Nothing
-            puntoycoma = (Mid(Linea, 1, InStrRev(Linea, ";", , CompareMethod.Text) + 0)) 'Recortamos si esta comentada la linea y buscamos la primera letra válida
+            puntoycoma = (Mid(Linea.TrimStart(), 1, 1)) 'Recortamos si esta comentada la linea y buscamos la primera letra válida
             If puntoycoma = ";" Then 'Si es comentada, saltamos directo
             Else
                 Posicion = InStr(Linea, "TempHidePath=", CompareMethod.Text)
@@ -147,7 +146,7 @@ lecturaultra:
             Else
                 Exit Do
             End If
-            puntoycoma = (Mid(Linea, 1, InStrRev(Linea, ";", , CompareMethod.Text) + 0)) 'Recortamos si esta comentada la linea y buscamos la primera letra válida
+            puntoycoma = (Mid(Linea.TrimStart(), 1, 1)) 'Recortamos si esta comentada la linea y buscamos la primera letra válida
             If puntoycoma = ";" Then 'Si es comentada, saltamos directo
             Else
                 Posicion = InStr(Linea, "Sound=", CompareMethod.Text)
@@ -204,7 +203,7 @@ lecturamapchanger:
 
         Linea = leesys4.ReadLine()
         Do While Linea IsNot Nothing
-            puntoycoma = (Mid(Linea, 1, InStrRev(Linea, ";", , CompareMethod.Text) + 0)) 'Recortamos si esta comentada la linea y buscamos la primera letra válida
+            puntoycoma = (Mid(Linea.TrimStart(), 1, 1)) 'Recortamos si esta comentada la linea y buscamos la primera letra válida
             If puntoycoma = ";" Then 'Si es comentada, saltamos directo
             Else
                 Posicion = InStr(Linea, "map_ta=", CompareMethod.Text)
@@ -229,7 +228,7 @@ lecturamapchanger:
         leesys4.Close()
         Linea = leesys5.ReadLine()
         Do While Linea IsNot Nothing
-            puntoycoma = (Mid(Linea, 1, InStrRev(Linea, ";", , CompareMethod.Text) + 0)) 'Recortamos si esta comentada la linea y buscamos la primera letra válida
+            puntoycoma = (Mid(Linea.TrimStart(), 1, 1)) 'Recortamos si esta comentada la linea y buscamos la primera letra válida
             If puntoycoma = ";" Then 'Si es comentada, saltamos directo
             Else
                 Posicion = InStr(Linea, "map_nt=", CompareMethod.Text)
@@ -252,7 +251,7 @@ lecturamapchanger:
         leesys5.Close()
         Linea = leesys6.ReadLine()
         Do While Linea IsNot Nothing
-            puntoycoma = (Mid(Linea, 1, InStrRev(Linea, ";", , CompareMethod.Text) + 0)) 'Recortamos si esta comentada la linea y buscamos la primera letra válida
+            puntoycoma = (Mid(Linea.TrimStart(), 1, 1)) 'Recortamos si esta comentada la linea y buscamos la primera letra válida
             If puntoycoma = ";" Then 'Si es comentada, saltamos directo
             Else
                 Posicion = InStr(Linea, "map_ot=", CompareMethod.Text)
@@ -280,7 +279,7 @@ lecturamapchanger:
         J = 0
         Linea = leeincio1.ReadLine()
         Do While Linea IsNot Nothing
-            puntoycoma = (Mid(Linea, 1, InStrRev(Linea, ";", , CompareMethod.Text) + 0)) 'Recortamos si esta comentada la linea y buscamos la primera letra válida
+            puntoycoma = (Mid(Linea.TrimStart(), 1, 1)) 'Recortamos si esta comentada la linea y buscamos la primera letra válida
             If puntoycoma = ";" Then 'Si es comentada, saltamos directo
             Else
                 Posicion = InStr(Linea, "ExeName=", CompareMethod.Text)
@@ -303,7 +302,7 @@ lecturamapchanger:
         leeincio1.Close()
         Linea = leeincio12.ReadLine()
         Do While Linea IsNot Nothing
-            puntoycoma = (Mid(Linea, 1, InStrRev(Linea, ";", , CompareMethod.Text) + 0)) 'Recortamos si esta comentada la linea y buscamos la primera letra válida
+            puntoycoma = (Mid(Linea.TrimStart(), 1, 1)) 'Recortamos si esta comentada la linea y buscamos la primera letra válida
             If puntoycoma = ";" Then 'Si es comentada, saltamos directo
             Else
                 Posicion = InStr(Linea, "DirContent=", CompareMethod.Text)
@@ -333,7 +332,7 @@ lecturamapchanger:
         leeincio12.Close()
         Linea = leeincio13.ReadLine()
         Do While Linea IsNot Nothing
-            puntoycoma = (Mid(Linea, 1, InStrRev(Linea, ";", , CompareMethod.Text) + 0)) 'Recortamos si esta comentada la linea y buscamos la primera letra válida
+            puntoycoma = (Mid(Linea.TrimStart(), 1, 1)) 'Recortamos si esta comentada la linea y buscamos la primera letra válida
             If puntoycoma = ";" Then 'Si es comentada, saltamos directo
             Else
                 Posicion = InStr(Linea, "DirSave=", CompareMethod.Text)
@@ -398,7 +397,7 @@ lecturafolders:
             If J = 0 Or J = 2 Or J = 4 Or J = 6 Then
                 Linea = ultra0.ReadLine()
                 Do While Linea IsNot Nothing
-                    puntoycoma = (Mid(Linea, 1, InStrRev(Linea, ";", , CompareMethod.Text) + 0)) 'Recortamos si esta comentada la linea y buscamos la primera letra válida
+                    puntoycoma = (Mid(Linea.TrimStart(), 1, 1)) 'Recortamos si esta comentada la linea y buscamos la primera letra válida
                     If puntoycoma = ";" Then 'Si es comentada, saltamos directo
                     Else
                         Posicion = InStr(Linea, "app=", CompareMethod.Text)
@@ -419,7 +418,7 @@ lecturafolders:
             If J = 0 Or J = 1 Or J = 4 Or J = 5 Then
                 Linea = ultra1.ReadLine()
                 Do While Linea IsNot Nothing
-                    puntoycoma = (Mid(Linea, 1, InStrRev(Linea, ";", , CompareMethod.Text) + 0)) 'Recortamos si esta comentada la linea y buscamos la primera letra válida
+                    puntoycoma = (Mid(Linea.TrimStart(), 1, 1)) 'Recortamos si esta comentada la linea y buscamos la primera letra válida
                     If puntoycoma = ";" Then 'Si es comentada, saltamos directo
                     Else
                         ' Matching is by substring and ignores case, so a line with "DirContent="
@@ -439,7 +438,7 @@ lecturafolders:
             If J = 0 Or J = 1 Or J = 2 Or J = 3 Then
                 Linea = ultra2.ReadLine()
                 Do While Linea IsNot Nothing
-                    puntoycoma = (Mid(Linea, 1, InStrRev(Linea, ";", , CompareMethod.Text) + 0)) 'Recortamos si esta comentada la linea y buscamos la primera letra válida
+                    puntoycoma = (Mid(Linea.TrimStart(), 1, 1)) 'Recortamos si esta comentada la linea y buscamos la primera letra válida
                     If puntoycoma = ";" Then 'Si es comentada, saltamos directo
                     Else
                         Posicion = InStr(Linea, "data=", CompareMethod.Text)
@@ -476,7 +475,7 @@ lecturafavorito:
         Dim leesys15 As StreamReader = New StreamReader(rutatmp)
         Linea = leesys13.ReadLine()
         Do While Linea IsNot Nothing
-            puntoycoma = (Mid(Linea, 1, InStrRev(Linea, ";", , CompareMethod.Text) + 0)) 'Recortamos si esta comentada la linea y buscamos la primera letra válida
+            puntoycoma = (Mid(Linea.TrimStart(), 1, 1)) 'Recortamos si esta comentada la linea y buscamos la primera letra válida
             If puntoycoma = ";" Then 'Si es comentada, saltamos directo
             Else
                 Posicion = InStr(Linea, "home=", CompareMethod.Text)
@@ -499,7 +498,7 @@ lecturafavorito:
         leesys13.Close()
         Linea = leesys14.ReadLine()
         Do While Linea IsNot Nothing
-            puntoycoma = (Mid(Linea, 1, InStrRev(Linea, ";", , CompareMethod.Text) + 0)) 'Recortamos si esta comentada la linea y buscamos la primera letra válida
+            puntoycoma = (Mid(Linea.TrimStart(), 1, 1)) 'Recortamos si esta comentada la linea y buscamos la primera letra válida
             If puntoycoma = ";" Then 'Si es comentada, saltamos directo
             Else
                 Posicion = InStr(Linea, "village=", CompareMethod.Text)
@@ -522,7 +521,7 @@ lecturafavorito:
         leesys14.Close()
         Linea = leesys15.ReadLine()
         Do While Linea IsNot Nothing
-            puntoycoma = (Mid(Linea, 1, InStrRev(Linea, ";", , CompareMethod.Text) + 0)) 'Recortamos si esta comentada la linea y buscamos la primera letra válida
+            puntoycoma = (Mid(Linea.TrimStart(), 1, 1)) 'Recortamos si esta comentada la linea y buscamos la primera letra válida
             If puntoycoma = ";" Then 'Si es comentada, saltamos directo
             Else
                 Posicion = InStr(Linea, "work=", CompareMethod.Text)
@@ -600,7 +599,7 @@ lecturafavorito:
             Else
                 Exit Do
             End If
-            puntoycoma = (Mid(Linea, 1, InStrRev(Linea, ";", , CompareMethod.Text) + 0)) 'Recortamos si esta comentada la linea y buscamos la primera letra válida
+            puntoycoma = (Mid(Linea.TrimStart(), 1, 1)) 'Recortamos si esta comentada la linea y buscamos la primera letra válida
             If puntoycoma = ";" Then 'Si es comentada, saltamos directo
             Else
                 ' The key is built from the slot number, so slot 3 looks for "name3=". The first
@@ -643,7 +642,7 @@ lecturafavorito:
             Else
                 Exit Do
             End If
-            puntoycoma = (Mid(Linea, 1, InStrRev(Linea, ";", , CompareMethod.Text) + 0)) 'Recortamos si esta comentada la linea y buscamos la primera letra válida
+            puntoycoma = (Mid(Linea.TrimStart(), 1, 1)) 'Recortamos si esta comentada la linea y buscamos la primera letra válida
             If puntoycoma = ";" Then 'Si es comentada, saltamos directo
             Else
                 Posicion = InStr(Linea, "path" & ComboBox0.Text & "=", CompareMethod.Text)
@@ -682,7 +681,7 @@ lecturafavorito:
             Else
                 Exit Do
             End If
-            puntoycoma = (Mid(Linea, 1, InStrRev(Linea, ";", , CompareMethod.Text) + 0)) 'Recortamos si esta comentada la linea y buscamos la primera letra válida
+            puntoycoma = (Mid(Linea.TrimStart(), 1, 1)) 'Recortamos si esta comentada la linea y buscamos la primera letra válida
             If puntoycoma = ";" Then 'Si es comentada, saltamos directo
             Else
                 Posicion = InStr(Linea, "param" & ComboBox0.Text & "=", CompareMethod.Text)
@@ -721,7 +720,7 @@ lecturafavorito:
             Else
                 Exit Do
             End If
-            puntoycoma = (Mid(Linea, 1, InStrRev(Linea, ";", , CompareMethod.Text) + 0)) 'Recortamos si esta comentada la linea y buscamos la primera letra válida
+            puntoycoma = (Mid(Linea.TrimStart(), 1, 1)) 'Recortamos si esta comentada la linea y buscamos la primera letra válida
             If puntoycoma = ";" Then 'Si es comentada, saltamos directo
             Else
                 Posicion = InStr(Linea, "icon" & ComboBox0.Text & "=", CompareMethod.Text)

@@ -40,10 +40,9 @@ Public Class Energia
         ' The loop runs to the end of the file, so if the key appears more than once, the last
         ' uncommented line wins.
         Do While Linea IsNot Nothing
-            ' Old_Valor is the text up to and including the last ";", so a line is skipped only
-            ' when its only semicolon is the first character. A line with no ";" gives "" and is
-            ' parsed.
-            Old_Valor = Mid(Linea, 1, InStrRev(Linea, ";", , CompareMethod.Text) + 0)
+            ' Old_Valor is the first character after any leading blanks, so a line is skipped
+            ' when it starts with ";". Any other line is parsed.
+            Old_Valor = Mid(Linea.TrimStart(), 1, 1)
             If Old_Valor = ";" Then
             Else
                 Posicion = InStr(Linea, "backlight_day=", CompareMethod.Text)
@@ -70,7 +69,7 @@ Public Class Energia
 
         Linea = io1.ReadLine()
         Do While Linea IsNot Nothing
-            Old_Valor = Mid(Linea, 1, InStrRev(Linea, ";", , CompareMethod.Text) + 0)
+            Old_Valor = Mid(Linea.TrimStart(), 1, 1)
             If Old_Valor = ";" Then
             Else
                 Posicion = InStr(Linea, "backlight_night=", CompareMethod.Text)
@@ -92,7 +91,7 @@ Public Class Energia
 
         Linea = io2.ReadLine()
         Do While Linea IsNot Nothing
-            Old_Valor = Mid(Linea, 1, InStrRev(Linea, ";", , CompareMethod.Text) + 0)
+            Old_Valor = Mid(Linea.TrimStart(), 1, 1)
             If Old_Valor = ";" Then
             Else
                 Posicion = InStr(Linea, "powermgm_state=", CompareMethod.Text)
@@ -121,7 +120,7 @@ Public Class Energia
         'Nuevo posibles ajustes diluted 
         Linea = io3.ReadLine()
         Do While Linea IsNot Nothing
-            Old_Valor = Mid(Linea, 1, InStrRev(Linea, ";", , CompareMethod.Text) + 0)
+            Old_Valor = Mid(Linea.TrimStart(), 1, 1)
             If Old_Valor = ";" Then
             Else
                 Posicion = InStr(Linea, "skip_suspend_process_all=", CompareMethod.Text)

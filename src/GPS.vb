@@ -59,10 +59,10 @@ Public Class GPS
             If posbarra <> 0 Then
                 Exit Do
             End If
-            ' Keeps the text up to the last semicolon, so only a line that starts with ";" and has
-            ' no other ";" is skipped as a comment. ";port=1" gives ";" and is skipped,
-            ' ";port=1;x" gives ";port=1;" and is read, and a line without ";" gives "".
-            Verifica2 = Mid(Linea, 1, InStrRev(Linea, ";") + 0)
+            ' Keeps the first character after any leading blanks, so a line that starts with ";"
+            ' is skipped as a comment. ";port=1" and ";port=1;x" give ";" and are skipped, and
+            ' "port=1" is read.
+            Verifica2 = Mid(Linea.TrimStart(), 1, 1)
             If Verifica2 = ";" Then
                 GoTo siguiente_linea1
             End If
@@ -112,7 +112,7 @@ siguiente_linea1:
             If posbarra <> 0 Then
                 Exit Do
             End If
-            Verifica2 = Mid(Linea, 1, InStrRev(Linea, ";") + 0)
+            Verifica2 = Mid(Linea.TrimStart(), 1, 1)
             If Verifica2 = ";" Then
                 GoTo siguiente_linea2
             End If
@@ -152,7 +152,7 @@ siguiente_linea2:
             If posbarra <> 0 Then
                 Exit Do
             End If
-            Verifica2 = Mid(Linea, 1, InStrRev(Linea, ";") + 0)
+            Verifica2 = Mid(Linea.TrimStart(), 1, 1)
             If Verifica2 = ";" Then
                 GoTo siguiente_linea3
             End If
@@ -182,7 +182,7 @@ siguiente_linea3:
         ' anywhere in the file wins.
         Linea = FLec4.ReadLine()
         Do While Not Linea Is Nothing
-            Verifica2 = Mid(Linea, 1, InStrRev(Linea, ";") + 0)
+            Verifica2 = Mid(Linea.TrimStart(), 1, 1)
             If Verifica2 = ";" Then
                 GoTo siguiente_linea4
             End If
@@ -207,7 +207,7 @@ siguiente_linea4:
 
         Linea = FLec5.ReadLine()
         Do While Not Linea Is Nothing
-            Verifica2 = Mid(Linea, 1, InStrRev(Linea, ";") + 0)
+            Verifica2 = Mid(Linea.TrimStart(), 1, 1)
             If Verifica2 = ";" Then
                 GoTo siguiente_linea5
             End If
@@ -247,7 +247,7 @@ siguiente_linea5:
             If posbarra <> 0 Then
                 Exit Do
             End If
-            Verifica2 = Mid(Linea, 1, InStrRev(Linea, ";") + 0)
+            Verifica2 = Mid(Linea.TrimStart(), 1, 1)
             If Verifica2 = ";" Then
                 GoTo siguiente_linea6
             End If
@@ -274,7 +274,7 @@ siguiente_linea6:
 
         Linea = FLec7.ReadLine()
         Do While Not Linea Is Nothing
-            Verifica2 = Mid(Linea, 1, InStrRev(Linea, ";") + 0)
+            Verifica2 = Mid(Linea.TrimStart(), 1, 1)
             If Verifica2 = ";" Then
                 GoTo siguiente_linea7
             End If

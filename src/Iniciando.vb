@@ -75,11 +75,10 @@ Public Class Iniciando
         Linea = sr.ReadLine
         'Mientras no lleguemos al final del fichero:
         Do While Not Linea Is Nothing
-            ' This is the text up to and including the last ";". It equals ";" only when the
-            ' line's single semicolon is its first character, e.g. `;text_x="100"` gives ";" and
-            ' the line is skipped as commented out. A line without ";" gives "" and is parsed, and
-            ' `;a;b` gives ";a;" and is parsed too.
-            ordenar = Mid(Linea, 1, InStrRev(Linea, ";") + 0)
+            ' This is the first character after any leading blanks. It equals ";" when the line
+            ' is commented out, e.g. `;text_x="100"` or `;a;b`, and the line is skipped. Any other
+            ' line is parsed.
+            ordenar = Mid(Linea.TrimStart(), 1, 1)
             If ordenar = ";" Then
                 GoTo salto
             End If
@@ -113,7 +112,7 @@ salto:
         Linea = sr1.ReadLine
         'Mientras no lleguemos al final del fichero:
         Do While Not Linea Is Nothing
-            ordenar = Mid(Linea, 1, InStrRev(Linea, ";") + 0)
+            ordenar = Mid(Linea.TrimStart(), 1, 1)
             If ordenar = ";" Then
                 GoTo salto1
             End If
@@ -176,7 +175,7 @@ salto1:
         Linea = sr2.ReadLine
         'Mientras no lleguemos al final del fichero:
         Do While Not Linea Is Nothing
-            ordenar = Mid(Linea, 1, InStrRev(Linea, ";") + 0)
+            ordenar = Mid(Linea.TrimStart(), 1, 1)
             If ordenar = ";" Then
                 GoTo salto2
             End If
@@ -354,7 +353,7 @@ salto2:
         Linea = sr3.ReadLine 'text_x
         'Mientras no lleguemos al final del fichero:
         Do While Not Linea Is Nothing
-            ordenar = Mid(Linea, 1, InStrRev(Linea, ";") + 0)
+            ordenar = Mid(Linea.TrimStart(), 1, 1)
             If ordenar = ";" Then
                 GoTo salto3
             End If
@@ -386,7 +385,7 @@ salto3:
         Linea = sr4.ReadLine 'text_y
         'Mientras no lleguemos al final del fichero:
         Do While Not Linea Is Nothing
-            ordenar = Mid(Linea, 1, InStrRev(Linea, ";") + 0)
+            ordenar = Mid(Linea.TrimStart(), 1, 1)
             If ordenar = ";" Then
                 GoTo salto4
             End If
@@ -413,7 +412,7 @@ salto4:
         Linea = sr5.ReadLine 'text_w
         'Mientras no lleguemos al final del fichero:
         Do While Not Linea Is Nothing
-            ordenar = Mid(Linea, 1, InStrRev(Linea, ";") + 0)
+            ordenar = Mid(Linea.TrimStart(), 1, 1)
             If ordenar = ";" Then
                 GoTo salto5
             End If
@@ -440,7 +439,7 @@ salto5:
         Linea = sr6.ReadLine
         'Mientras no lleguemos al final del fichero:
         Do While Not Linea Is Nothing
-            ordenar = Mid(Linea, 1, InStrRev(Linea, ";") + 0)
+            ordenar = Mid(Linea.TrimStart(), 1, 1)
             If ordenar = ";" Then
                 GoTo salto6
             End If
@@ -470,7 +469,7 @@ salto6:
         Linea = sr7.ReadLine
         'Mientras no lleguemos al final del fichero:
         Do While Not Linea Is Nothing
-            ordenar = Mid(Linea, 1, InStrRev(Linea, ";") + 0)
+            ordenar = Mid(Linea.TrimStart(), 1, 1)
             If ordenar = ";" Then
                 GoTo salto7
             End If
@@ -499,7 +498,7 @@ salto7:
         Linea = sr9.ReadLine
         'Mientras no lleguemos al final del fichero:
         Do While Not Linea Is Nothing
-            ordenar = Mid(Linea, 1, InStrRev(Linea, ";") + 0)
+            ordenar = Mid(Linea.TrimStart(), 1, 1)
             If ordenar = ";" Then
                 GoTo salto8
             End If
@@ -531,7 +530,7 @@ salto8:
         Linea = sr10.ReadLine
         'Mientras no lleguemos al final del fichero:
         Do While Not Linea Is Nothing
-            ordenar = Mid(Linea, 1, InStrRev(Linea, ";") + 0)
+            ordenar = Mid(Linea.TrimStart(), 1, 1)
             If ordenar = ";" Then
                 GoTo salto9
             End If
@@ -590,7 +589,7 @@ Nexttu:
             If Posicionx <> 0 Then
                 Exit Do
             End If
-            ordenar = Mid(Linea, 1, InStrRev(Linea, ";") + 0)
+            ordenar = Mid(Linea.TrimStart(), 1, 1)
             If ordenar = ";" Then
                 GoTo salta10
             End If

@@ -60,11 +60,10 @@ Public Class Navegacion
         ' The whole file is scanned and every match is applied. Because of the paired
         ' CheckedChanged handlers, the last active occurrence of the key decides the box.
         Do While Not Linea Is Nothing
-            ' Keeps the text up to and including the last ';'. The line is skipped only when that
-            ' result is exactly ";", meaning the line starts with ';' and has no other ';'. For
-            ' example, ";gps_pos_to_road=1" gives ";" and is skipped. "a;b" gives "a;" and is
-            ' parsed. A line with no ';' gives "" and is parsed.
-            Linea1 = Mid(Linea, 1, InStrRev(Linea, ";", , 1) + 0)
+            ' Keeps the first character after any leading blanks. The line is skipped only when
+            ' that is ";", meaning the line starts with ';'. For example, ";gps_pos_to_road=1"
+            ' gives ";" and is skipped. "a;b" gives "a" and is parsed.
+            Linea1 = Mid(Linea.TrimStart(), 1, 1)
             If Linea1 = ";" Then
                 Linea = Sr.ReadLine
                 Continue Do
@@ -98,7 +97,7 @@ Public Class Navegacion
 
         Linea = Tr.ReadLine
         Do While Not Linea Is Nothing
-            Linea1 = Mid(Linea, 1, InStrRev(Linea, ";", , 1) + 0)
+            Linea1 = Mid(Linea.TrimStart(), 1, 1)
             If Linea1 = ";" Then
                 Linea = Tr.ReadLine
                 Continue Do
@@ -127,7 +126,7 @@ Public Class Navegacion
 
         Linea = Ur.ReadLine
         Do While Not Linea Is Nothing
-            Linea1 = Mid(Linea, 1, InStrRev(Linea, ";", , 1) + 0)
+            Linea1 = Mid(Linea.TrimStart(), 1, 1)
             If Linea1 = ";" Then
                 Linea = Ur.ReadLine
                 Continue Do
@@ -156,7 +155,7 @@ Public Class Navegacion
 
         Linea = Vr.ReadLine
         Do While Not Linea Is Nothing
-            Linea1 = Mid(Linea, 1, InStrRev(Linea, ";", , 1) + 0)
+            Linea1 = Mid(Linea.TrimStart(), 1, 1)
             If Linea1 = ";" Then
                 Linea = Vr.ReadLine
                 Continue Do
@@ -184,7 +183,7 @@ Public Class Navegacion
 
         Linea = Wr.ReadLine
         Do While Not Linea Is Nothing
-            Linea1 = Mid(Linea, 1, InStrRev(Linea, ";", , 1) + 0)
+            Linea1 = Mid(Linea.TrimStart(), 1, 1)
             If Linea1 = ";" Then
                 Linea = Wr.ReadLine
                 Continue Do
@@ -210,7 +209,7 @@ Public Class Navegacion
 
                     Linea = Xr.ReadLine
                     Do While Not Linea Is Nothing
-                        Linea1 = Mid(Linea, 1, InStrRev(Linea, ";", , 1) + 0)
+                        Linea1 = Mid(Linea.TrimStart(), 1, 1)
                         If Linea1 = ";" Then
                             Linea = Xr.ReadLine
                             Continue Do
@@ -245,7 +244,7 @@ Public Class Navegacion
 
         Linea = Zr.ReadLine
         Do While Not Linea Is Nothing
-            Linea1 = Mid(Linea, 1, InStrRev(Linea, ";", , 1) + 0)
+            Linea1 = Mid(Linea.TrimStart(), 1, 1)
             If Linea1 = ";" Then
                 Linea = Zr.ReadLine
                 Continue Do
@@ -269,7 +268,7 @@ Public Class Navegacion
 
                 Linea = Yb.ReadLine
                 Do While Not Linea Is Nothing
-                    Linea1 = Mid(Linea, 1, InStrRev(Linea, ";", , 1) + 0)
+                    Linea1 = Mid(Linea.TrimStart(), 1, 1)
                     If Linea1 = ";" Then
                         Linea = Yb.ReadLine
                         Continue Do
@@ -325,7 +324,7 @@ Sin_Fichero:
         'feature
         Linea = Rs.ReadLine
         Do While Not Linea Is Nothing
-            Linea1 = Mid(Linea, 1, InStrRev(Linea, ";", , 1) + 0)
+            Linea1 = Mid(Linea.TrimStart(), 1, 1)
             If Linea1 = ";" Then
                 Linea = Rs.ReadLine
                 Continue Do
@@ -357,7 +356,7 @@ Sin_Fichero:
 
         Linea = Ss.ReadLine
         Do While Not Linea Is Nothing
-            Linea1 = Mid(Linea, 1, InStrRev(Linea, ";", , 1) + 0)
+            Linea1 = Mid(Linea.TrimStart(), 1, 1)
             If Linea1 = ";" Then
                 Linea = Ss.ReadLine
                 Continue Do
@@ -386,7 +385,7 @@ Sin_Fichero:
 
         Linea = Ps.ReadLine
         Do While Not Linea Is Nothing
-            Linea1 = Mid(Linea, 1, InStrRev(Linea, ";", , 1) + 0)
+            Linea1 = Mid(Linea.TrimStart(), 1, 1)
             If Linea1 = ";" Then
                 Linea = Ps.ReadLine
                 Continue Do
@@ -446,7 +445,7 @@ Sin_Fichero1:
             Posicion2 = InStr(Linea, "[", CompareMethod.Text)
             If Posicion2 <> 0 Then Exit Do
 
-            Linea1 = Mid(Linea, 1, InStrRev(Linea, ";", , 1) + 0)
+            Linea1 = Mid(Linea.TrimStart(), 1, 1)
             If Linea1 = ";" Then
                 Linea = Sr1.ReadLine
                 Continue Do
@@ -493,7 +492,7 @@ Sin_Fichero1:
             Posicion2 = InStr(Linea, "[", CompareMethod.Text)
             If Posicion2 <> 0 Then Exit Do
 
-            Linea1 = Mid(Linea, 1, InStrRev(Linea, ";", , 1) + 0)
+            Linea1 = Mid(Linea.TrimStart(), 1, 1)
             If Linea1 = ";" Then
                 Linea = Tr1.ReadLine
                 Continue Do
@@ -536,7 +535,7 @@ Sin_Fichero1:
             Posicion2 = InStr(Linea, "[", CompareMethod.Text)
             If Posicion2 <> 0 Then Exit Do
 
-            Linea1 = Mid(Linea, 1, InStrRev(Linea, ";", , 1) + 0)
+            Linea1 = Mid(Linea.TrimStart(), 1, 1)
             If Linea1 = ";" Then
                 Linea = Ur1.ReadLine
                 Continue Do

@@ -45,11 +45,10 @@ Public Class Otros3D
         Dim CargarArchivo4 As New StreamReader(ArchivoNombre)
         Linea = CargarArchivo.ReadLine
         While Not Linea Is Nothing
-            ' Keeps the text up to the last semicolon. A line is skipped only when that text is
-            ' exactly ";", meaning it starts with ";" and holds no other one. For
-            ' ;roadsign_font_size="12" the result is ";". A line with no semicolon gives "" and is
-            ' parsed.
-            Caracter = Mid(Linea, 1, InStrRev(Linea, ";", , CompareMethod.Text))
+            ' Keeps the first character after any leading blanks. A line is skipped only when
+            ' that is ";", meaning it starts with ";". For ;roadsign_font_size="12" the result is
+            ' ";". Any other line is parsed.
+            Caracter = Mid(Linea.TrimStart(), 1, 1)
             If Caracter = ";" Then
             Else
                 Posicion = InStr(Linea, "roadsign_lines_per_screen=", CompareMethod.Text)
@@ -77,7 +76,7 @@ Public Class Otros3D
         CargarArchivo.Close()
         Linea = CargarArchivo1.ReadLine
         While Not Linea Is Nothing
-            Caracter = Mid(Linea, 1, InStrRev(Linea, ";", , CompareMethod.Text))
+            Caracter = Mid(Linea.TrimStart(), 1, 1)
             If Caracter = ";" Then
             Else
                 Posicion = InStr(Linea, "roadsign_font_size=", CompareMethod.Text)
@@ -100,7 +99,7 @@ Public Class Otros3D
         CargarArchivo1.Close()
         Linea = CargarArchivo2.ReadLine
         While Not Linea Is Nothing
-            Caracter = Mid(Linea, 1, InStrRev(Linea, ";", , CompareMethod.Text))
+            Caracter = Mid(Linea.TrimStart(), 1, 1)
             If Caracter = ";" Then
             Else
                 Posicion = InStr(Linea, "navi_mode_roadsign_dist_limit=", CompareMethod.Text)
@@ -123,7 +122,7 @@ Public Class Otros3D
         CargarArchivo2.Close()
         Linea = CargarArchivo3.ReadLine
         While Not Linea Is Nothing
-            Caracter = Mid(Linea, 1, InStrRev(Linea, ";", , CompareMethod.Text))
+            Caracter = Mid(Linea.TrimStart(), 1, 1)
             If Caracter = ";" Then
             Else
                 Posicion = InStr(Linea, "hide_tmc_on_road=", CompareMethod.Text)
@@ -151,7 +150,7 @@ Public Class Otros3D
         CargarArchivo3.Close()
         Linea = CargarArchivo4.ReadLine
         While Not Linea Is Nothing
-            Caracter = Mid(Linea, 1, InStrRev(Linea, ";", , CompareMethod.Text))
+            Caracter = Mid(Linea.TrimStart(), 1, 1)
             If Caracter = ";" Then
             Else
                 Posicion = InStr(Linea, "disable_roadsign_navigation_mode=", CompareMethod.Text)
@@ -193,7 +192,7 @@ cars:
         Dim Cargaro As New StreamReader(ArchivoNombre)
         Linea = Cargar.ReadLine
         While Not Linea Is Nothing
-            Caracter = Mid(Linea, 1, InStrRev(Linea, ";", , CompareMethod.Text))
+            Caracter = Mid(Linea.TrimStart(), 1, 1)
             If Caracter = ";" Then
             Else
                 Posicion = InStr(Linea, "work_dir=", CompareMethod.Text)
@@ -215,7 +214,7 @@ cars:
         Cargar.Close()
         Linea = Cargaro.ReadLine
         While Not Linea Is Nothing
-            Caracter = Mid(Linea, 1, InStrRev(Linea, ";", , CompareMethod.Text))
+            Caracter = Mid(Linea.TrimStart(), 1, 1)
             If Caracter = ";" Then
             Else
                 Posicion = InStr(Linea, "mortscript=", CompareMethod.Text)

@@ -93,12 +93,11 @@ Public Class Radares
         Do While Not Linea Is Nothing
             Posicion2 = InStr(Linea, "[", CompareMethod.Text)
             If Posicion2 Then Exit Do
-            ' Keeps the text up to and including the last semicolon. The result equals ';' only
-            ' when the line starts with ';' and has no other semicolon, and that is how
-            ' commented-out keys are skipped. Example: ';Speedcam_max_angle="10"' gives ';' and is
-            ' skipped, while 'Speedcam_max_angle=10 ;x' gives 'Speedcam_max_angle=10 ;' and is
-            ' parsed. A line without any semicolon gives an empty string.
-            puntoycoma = Mid(Linea, 1, InStrRev(Linea, ";", , CompareMethod.Text) + 0)
+            ' Keeps the first character after any leading blanks. The result equals ';' only
+            ' when the line starts with ';', and that is how commented-out keys are skipped.
+            ' Example: ';Speedcam_max_angle="10"' gives ';' and is skipped, while
+            ' 'Speedcam_max_angle=10 ;x' gives 'S' and is parsed.
+            puntoycoma = Mid(Linea.TrimStart(), 1, 1)
 
             If puntoycoma = ";" Then
                 Linea = lector.ReadLine()
@@ -140,7 +139,7 @@ Public Class Radares
         Do While Not Linea Is Nothing
             Posicion2 = InStr(Linea, "[", CompareMethod.Text)
             If Posicion2 Then Exit Do
-            puntoycoma = Mid(Linea, 1, InStrRev(Linea, ";", , CompareMethod.Text) + 0)
+            puntoycoma = Mid(Linea.TrimStart(), 1, 1)
 
             If puntoycoma = ";" Then
                 Linea = lector1.ReadLine()
@@ -175,7 +174,7 @@ Public Class Radares
         Do While Not Linea Is Nothing
             Posicion2 = InStr(Linea, "[", CompareMethod.Text)
             If Posicion2 Then Exit Do
-            puntoycoma = Mid(Linea, 1, InStrRev(Linea, ";", , CompareMethod.Text) + 0)
+            puntoycoma = Mid(Linea.TrimStart(), 1, 1)
 
             If puntoycoma = ";" Then
                 Linea = lector2.ReadLine()
@@ -209,7 +208,7 @@ Public Class Radares
         Do While Not Linea Is Nothing
             Posicion2 = InStr(Linea, "[", CompareMethod.Text)
             If Posicion2 Then Exit Do
-            puntoycoma = Mid(Linea, 1, InStrRev(Linea, ";", , CompareMethod.Text) + 0)
+            puntoycoma = Mid(Linea.TrimStart(), 1, 1)
 
             If puntoycoma = ";" Then
                 Linea = lector3.ReadLine()
@@ -467,7 +466,7 @@ lectorcat:
 
         Linea = lector4.ReadLine()
         Do While Not Linea Is Nothing
-            puntoycoma = Mid(Linea, 1, InStrRev(Linea, ";", , CompareMethod.Text) + 0)
+            puntoycoma = Mid(Linea.TrimStart(), 1, 1)
             If puntoycoma = ";" Then
                 Linea = lector4.ReadLine()
                 Continue Do
@@ -492,7 +491,7 @@ lectorcat:
 
         Linea = lector44.ReadLine()
         Do While Not Linea Is Nothing
-            puntoycoma = Mid(Linea, 1, InStrRev(Linea, ";", , CompareMethod.Text) + 0)
+            puntoycoma = Mid(Linea.TrimStart(), 1, 1)
             If puntoycoma = ";" Then
                 Linea = lector44.ReadLine()
                 Continue Do
@@ -515,7 +514,7 @@ lectorcat:
 
         Linea = lector444.ReadLine()
         Do While Not Linea Is Nothing
-            puntoycoma = Mid(Linea, 1, InStrRev(Linea, ";", , CompareMethod.Text) + 0)
+            puntoycoma = Mid(Linea.TrimStart(), 1, 1)
             If puntoycoma = ";" Then
                 Linea = lector444.ReadLine()
                 Continue Do
@@ -541,7 +540,7 @@ lectorcat:
 
         Linea = lector4444.ReadLine()
         Do While Not Linea Is Nothing
-            puntoycoma = Mid(Linea, 1, InStrRev(Linea, ";", , CompareMethod.Text) + 0)
+            puntoycoma = Mid(Linea.TrimStart(), 1, 1)
             If puntoycoma = ";" Then
                 Linea = lector4444.ReadLine()
                 Continue Do
@@ -564,7 +563,7 @@ lectorcat:
 
         Linea = lector7.ReadLine()
         Do While Not Linea Is Nothing
-            puntoycoma = Mid(Linea, 1, InStrRev(Linea, ";", , CompareMethod.Text) + 0)
+            puntoycoma = Mid(Linea.TrimStart(), 1, 1)
             If puntoycoma = ";" Then
                 Linea = lector7.ReadLine()
                 Continue Do
@@ -583,7 +582,7 @@ lectorcat:
 
         Linea = lector11.ReadLine()
         Do While Not Linea Is Nothing
-            puntoycoma = Mid(Linea, 1, InStrRev(Linea, ";", , CompareMethod.Text) + 0)
+            puntoycoma = Mid(Linea.TrimStart(), 1, 1)
             If puntoycoma = ";" Then
                 Linea = lector11.ReadLine()
                 Continue Do
@@ -631,7 +630,7 @@ lectorsys:
         Do While Not Linea Is Nothing
             Posicion2 = InStr(Linea, "[", CompareMethod.Text)
             If Posicion2 Then Exit Do
-            puntoycoma = Mid(Linea, 1, InStrRev(Linea, ";", , CompareMethod.Text) + 0)
+            puntoycoma = Mid(Linea.TrimStart(), 1, 1)
 
             If puntoycoma = ";" Then
                 Linea = lector3.ReadLine()
@@ -663,7 +662,7 @@ lectorsys:
         Do While Not Linea Is Nothing
             Posicion2 = InStr(Linea, "[", CompareMethod.Text)
             If Posicion2 Then Exit Do
-            puntoycoma = Mid(Linea, 1, InStrRev(Linea, ";", , CompareMethod.Text) + 0)
+            puntoycoma = Mid(Linea.TrimStart(), 1, 1)
 
             If puntoycoma = ";" Then
                 Linea = lector4b.ReadLine()
@@ -695,7 +694,7 @@ lectorsys:
         Do While Not Linea Is Nothing
             Posicion2 = InStr(Linea, "[", CompareMethod.Text)
             If Posicion2 Then Exit Do
-            puntoycoma = Mid(Linea, 1, InStrRev(Linea, ";", , CompareMethod.Text) + 0)
+            puntoycoma = Mid(Linea.TrimStart(), 1, 1)
 
             If puntoycoma = ";" Then
                 Linea = lector444b.ReadLine()
@@ -728,7 +727,7 @@ lectorsys:
         Do While Not Linea Is Nothing
             Posicion2 = InStr(Linea, "[", CompareMethod.Text)
             If Posicion2 Then Exit Do
-            puntoycoma = Mid(Linea, 1, InStrRev(Linea, ";", , CompareMethod.Text) + 0)
+            puntoycoma = Mid(Linea.TrimStart(), 1, 1)
 
             If puntoycoma = ";" Then
                 Linea = lector4444b.ReadLine()
@@ -760,7 +759,7 @@ lectorsys:
         Do While Not Linea Is Nothing
             Posicion2 = InStr(Linea, "[", CompareMethod.Text)
             If Posicion2 Then Exit Do
-            puntoycoma = Mid(Linea, 1, InStrRev(Linea, ";", , CompareMethod.Text) + 0)
+            puntoycoma = Mid(Linea.TrimStart(), 1, 1)
 
             If puntoycoma = ";" Then
                 Linea = lector7b.ReadLine()
@@ -792,7 +791,7 @@ lectorsys:
         Do While Not Linea Is Nothing
             Posicion2 = InStr(Linea, "[", CompareMethod.Text)
             If Posicion2 Then Exit Do
-            puntoycoma = Mid(Linea, 1, InStrRev(Linea, ";", , CompareMethod.Text) + 0)
+            puntoycoma = Mid(Linea.TrimStart(), 1, 1)
 
             If puntoycoma = ";" Then
                 Linea = lector11b.ReadLine()

@@ -46,9 +46,9 @@ SalirSpa1_1:
             ' Any line containing '[' is taken as the next section header and ends the search.
             Posicion2 = InStr(Linea, "[", CompareMethod.Text)
             If Posicion2 <> 0 Then Exit Do
-            ' A line is skipped only when its first ';' is its first character, e.g.
-            ' ';Speedcam_max_angle=30'; a line with no ';' gives an empty string here.
-            puntoycoma = Mid(Linea, 1, (InStr(Linea, ";", CompareMethod.Text) + 0))
+            ' A line is skipped only when its first character after any leading blanks is ';',
+            ' e.g. ';Speedcam_max_angle=30'.
+            puntoycoma = Mid(Linea.TrimStart(), 1, 1)
             If puntoycoma = ";" Then GoTo saltaradar1
 
             Posicion = InStr(Linea, "Speedcam_max_angle=", CompareMethod.Text)
@@ -90,7 +90,7 @@ SalirSpa2_1:
         Do While Not Linea Is Nothing
             Posicion2 = InStr(Linea, "[", CompareMethod.Text)
             If Posicion2 <> 0 Then Exit Do
-            puntoycoma = Mid(Linea, 1, (InStr(Linea, ";", CompareMethod.Text) + 0))
+            puntoycoma = Mid(Linea.TrimStart(), 1, 1)
             If puntoycoma = ";" Then GoTo saltaradar2
 
             Posicion = InStr(Linea, "Speedcam_snap_distance=", CompareMethod.Text)
@@ -126,7 +126,7 @@ SalirSpa3_1:
         Do While Not Linea Is Nothing
             Posicion2 = InStr(Linea, "[", CompareMethod.Text)
             If Posicion2 <> 0 Then Exit Do
-            puntoycoma = Mid(Linea, 1, (InStr(Linea, ";", CompareMethod.Text) + 0))
+            puntoycoma = Mid(Linea.TrimStart(), 1, 1)
             If puntoycoma = ";" Then GoTo saltaradar3
 
             Posicion = InStr(Linea, "Speedcam_max_lookahead=", CompareMethod.Text)
@@ -162,7 +162,7 @@ SalirSpa4_1:
         Do While Not Linea Is Nothing
             Posicion2 = InStr(Linea, "[", CompareMethod.Text)
             If Posicion2 <> 0 Then Exit Do
-            puntoycoma = Mid(Linea, 1, (InStr(Linea, ";", CompareMethod.Text) + 0))
+            puntoycoma = Mid(Linea.TrimStart(), 1, 1)
             If puntoycoma = ";" Then GoTo saltaradar4
 
             Posicion = InStr(Linea, "Speedcam_maxdistance_from_road=", CompareMethod.Text)

@@ -30,10 +30,10 @@ Partial Public Class Radares31
             Dim objReader4 As New System.IO.StreamReader(rutatmp) : Dim objReader5 As New System.IO.StreamReader(rutatmp)
             Linea = objReader.ReadLine
             Do Until Linea Is Nothing
-                ' This takes the text up to and including the last semicolon. The line is skipped
-                ' only when that text is exactly ";", which happens when its one semicolon is the
-                ' first character. A line with no semicolon yields "" and is still parsed.
-                puntoycoma = Mid(Linea, 1, InStrRev(Linea, ";"))
+                ' This takes the first character after any leading blanks. The line is skipped
+                ' only when that is ";", which happens when the line starts with a semicolon. Any
+                ' other line is still parsed.
+                puntoycoma = Mid(Linea.TrimStart(), 1, 1)
                 If puntoycoma = ";" Then GoTo parte0
                 Posicion = InStr(Linea, "activated_spoken_type=")
                 If Posicion = 0 Then GoTo parte0
@@ -61,7 +61,7 @@ parte0:
             objReader.Close()
             Linea = objReader1.ReadLine
             Do Until Linea Is Nothing
-                puntoycoma = Mid(Linea, 1, InStrRev(Linea, ";"))
+                puntoycoma = Mid(Linea.TrimStart(), 1, 1)
                 If puntoycoma = ";" Then GoTo parte1
                 Posicion = InStr(Linea, "approach_beep_spoken_type=")
                 If Posicion = 0 Then GoTo parte1
@@ -80,7 +80,7 @@ parte1:
             objReader1.Close()
             Linea = objReader2.ReadLine
             Do Until Linea Is Nothing
-                puntoycoma = Mid(Linea, 1, InStrRev(Linea, ";"))
+                puntoycoma = Mid(Linea.TrimStart(), 1, 1)
                 If puntoycoma = ";" Then GoTo parte2
                 Posicion = InStr(Linea, "activated_min_speech_repeat_delay=")
                 If Posicion = 0 Then GoTo parte2
@@ -102,7 +102,7 @@ parte2:
             objReader2.Close()
             Linea = objReader3.ReadLine
             Do Until Linea Is Nothing
-                puntoycoma = Mid(Linea, 1, InStrRev(Linea, ";"))
+                puntoycoma = Mid(Linea.TrimStart(), 1, 1)
                 If puntoycoma = ";" Then GoTo parte3
                 Posicion = InStr(Linea, "activated_speech=")
                 If Posicion = 0 Then GoTo parte3
@@ -122,7 +122,7 @@ parte3:
             objReader3.Close()
             Linea = objReader4.ReadLine
             Do Until Linea Is Nothing
-                puntoycoma = Mid(Linea, 1, InStrRev(Linea, ";"))
+                puntoycoma = Mid(Linea.TrimStart(), 1, 1)
                 If puntoycoma = ";" Then GoTo parte4
                 Posicion = InStr(Linea, "approach_beep_sound=")
                 If Posicion = 0 Then
@@ -143,7 +143,7 @@ parte4:
             objReader4.Close()
             Linea = objReader5.ReadLine
             Do Until Linea Is Nothing
-                puntoycoma = Mid(Linea, 1, InStrRev(Linea, ";"))
+                puntoycoma = Mid(Linea.TrimStart(), 1, 1)
                 If puntoycoma = ";" Then GoTo parte5
                 Posicion = InStr(Linea, "" & "overspeed_spoken_type=")
                 If Posicion = 0 Then GoTo parte5
@@ -194,7 +194,7 @@ parte5:
                 ' value with a bracket.
                 Posicion2 = InStr(Linea, "[")
                 If Posicion2 <> 0 Then Exit Do
-                puntoycoma = Mid(Linea, 1, InStrRev(Linea, ";"))
+                puntoycoma = Mid(Linea.TrimStart(), 1, 1)
                 If puntoycoma = ";" Then GoTo FINAL
                 Posicion = InStr(Linea, "activated_spoken_type=")
                 If Posicion = 0 Then GoTo FINAL
@@ -221,7 +221,7 @@ FINAL:
             Do Until Linea Is Nothing
                 Posicion2 = InStr(Linea, "[")
                 If Posicion2 <> 0 Then Exit Do
-                puntoycoma = Mid(Linea, 1, InStrRev(Linea, ";"))
+                puntoycoma = Mid(Linea.TrimStart(), 1, 1)
                 If puntoycoma = ";" Then GoTo FINAL1
                 Posicion = InStr(Linea, "approach_beep_spoken_type=")
                 If Posicion = 0 Then GoTo FINAL1
@@ -249,7 +249,7 @@ FINAL1:
             Do Until Linea Is Nothing
                 Posicion2 = InStr(Linea, "[")
                 If Posicion2 <> 0 Then Exit Do
-                puntoycoma = Mid(Linea, 1, InStrRev(Linea, ";"))
+                puntoycoma = Mid(Linea.TrimStart(), 1, 1)
                 If puntoycoma = ";" Then GoTo FINAL2
                 Posicion = InStr(Linea, "activated_min_speech_repeat_delay=")
                 If Posicion = 0 Then GoTo FINAL2
@@ -277,7 +277,7 @@ FINAL2:
             Do Until Linea Is Nothing
                 Posicion2 = InStr(Linea, "[")
                 If Posicion2 <> 0 Then Exit Do
-                puntoycoma = Mid(Linea, 1, InStrRev(Linea, ";"))
+                puntoycoma = Mid(Linea.TrimStart(), 1, 1)
                 If puntoycoma = ";" Then GoTo FINAL3
                 Posicion = InStr(Linea, "activated_speech=")
                 If Posicion = 0 Then GoTo FINAL3
@@ -303,7 +303,7 @@ FINAL3:
             Do Until Linea Is Nothing
                 Posicion2 = InStr(Linea, "[")
                 If Posicion2 <> 0 Then Exit Do
-                puntoycoma = Mid(Linea, 1, InStrRev(Linea, ";"))
+                puntoycoma = Mid(Linea.TrimStart(), 1, 1)
                 If puntoycoma = ";" Then GoTo FINAL5
                 ' Unlike the working copy, a missing key here leaves ComboBox10 unchanged instead
                 ' of setting "None".
@@ -331,7 +331,7 @@ FINAL5:
             Do Until Linea Is Nothing
                 Posicion2 = InStr(Linea, "[")
                 If Posicion2 <> 0 Then Exit Do
-                puntoycoma = Mid(Linea, 1, InStrRev(Linea, ";"))
+                puntoycoma = Mid(Linea.TrimStart(), 1, 1)
                 If puntoycoma = ";" Then GoTo FINAL4
                 Posicion = InStr(Linea, "" & "overspeed_spoken_type=")
                 If Posicion = 0 Then GoTo FINAL4

@@ -54,11 +54,10 @@ Public Class Ruta
             Linea = route.ReadLine
 
             Do While Not (Linea Is Nothing)
-                ' Keeps the text up to and including the last ';'. A line is skipped as commented
-                ' out only when this is exactly ";", that is, when its single semicolon is the
-                ' first character. For example, ;route_type="ECO" gives ";" and is skipped, while
-                ' a line with no ';' gives "" and is parsed.
-                Iniciolin = Mid(Linea, 1, (InStrRev(Linea, ";", Compare:=CompareMethod.Text) + 0))
+                ' Keeps the first character after any leading blanks. A line is skipped as
+                ' commented out only when this is ";". For example, ;route_type="ECO" gives ";" and
+                ' is skipped, while any other line is parsed.
+                Iniciolin = Mid(Linea.TrimStart(), 1, 1)
                 If (Iniciolin = ";") Then
                 Else
                     Posicion = InStr(Linea, "route_type=", Compare:=CompareMethod.Text)
@@ -94,7 +93,7 @@ Public Class Ruta
 
             Linea = route1.ReadLine
             Do While Not (Linea Is Nothing)
-                Iniciolin = Mid(Linea, 1, (InStrRev(Linea, ";", Compare:=CompareMethod.Text) + 0))
+                Iniciolin = Mid(Linea.TrimStart(), 1, 1)
                 If (Iniciolin = ";") Then
                 Else
                     Posicion = InStr(Linea, "vehicle_type=", Compare:=CompareMethod.Text)
@@ -121,7 +120,7 @@ Public Class Ruta
 
             Linea = route2.ReadLine
             Do While Not (Linea Is Nothing)
-                Iniciolin = Mid(Linea, 1, (InStrRev(Linea, ";", Compare:=CompareMethod.Text) + 0))
+                Iniciolin = Mid(Linea.TrimStart(), 1, 1)
                 If (Iniciolin = ";") Then
                 Else
                     Posicion = InStr(Linea, "correctness=", Compare:=CompareMethod.Text)
@@ -143,7 +142,7 @@ Public Class Ruta
 
             Linea = route3.ReadLine
             Do While Not (Linea Is Nothing)
-                Iniciolin = Mid(Linea, 1, (InStrRev(Linea, ";", Compare:=CompareMethod.Text) + 0))
+                Iniciolin = Mid(Linea.TrimStart(), 1, 1)
                 If (Iniciolin = ";") Then
                 Else
                     Posicion = InStr(Linea, "guidance_at_highway_entry=", Compare:=CompareMethod.Text)
@@ -166,7 +165,7 @@ Public Class Ruta
 
             Linea = route4.ReadLine
             Do While Not (Linea Is Nothing)
-                Iniciolin = Mid(Linea, 1, (InStrRev(Linea, ";", Compare:=CompareMethod.Text) + 0))
+                Iniciolin = Mid(Linea.TrimStart(), 1, 1)
                 If (Iniciolin = ";") Then
                 Else
                     Posicion = InStr(Linea, "minimum_hnr_distance_km=", Compare:=CompareMethod.Text)
@@ -188,7 +187,7 @@ Public Class Ruta
 
             Linea = route5.ReadLine
             Do While Not (Linea Is Nothing)
-                Iniciolin = Mid(Linea, 1, (InStrRev(Linea, ";", Compare:=CompareMethod.Text) + 0))
+                Iniciolin = Mid(Linea.TrimStart(), 1, 1)
                 If (Iniciolin = ";") Then
                 Else
                     Posicion = InStr(Linea, "slow_car_speed=", Compare:=CompareMethod.Text)
@@ -210,7 +209,7 @@ Public Class Ruta
 
             Linea = route6.ReadLine
             Do While Not (Linea Is Nothing)
-                Iniciolin = Mid(Linea, 1, (InStrRev(Linea, ";", Compare:=CompareMethod.Text) + 0))
+                Iniciolin = Mid(Linea.TrimStart(), 1, 1)
                 If (Iniciolin = ";") Then
                 Else
                     Posicion = InStr(Linea, "fast_car_speed=", Compare:=CompareMethod.Text)
@@ -232,7 +231,7 @@ Public Class Ruta
 
             Linea = route7.ReadLine
             Do While Not (Linea Is Nothing)
-                Iniciolin = Mid(Linea, 1, (InStrRev(Linea, ";", Compare:=CompareMethod.Text) + 0))
+                Iniciolin = Mid(Linea.TrimStart(), 1, 1)
                 If (Iniciolin = ";") Then
                 Else
                     Posicion = InStr(Linea, "motorcycle_speed=", Compare:=CompareMethod.Text)
@@ -254,7 +253,7 @@ Public Class Ruta
 
             Linea = route8.ReadLine
             Do While Not (Linea Is Nothing)
-                Iniciolin = Mid(Linea, 1, (InStrRev(Linea, ";", Compare:=CompareMethod.Text) + 0))
+                Iniciolin = Mid(Linea.TrimStart(), 1, 1)
                 If (Iniciolin = ";") Then
                 Else
                     Posicion = InStr(Linea, "offroad_speed=", Compare:=CompareMethod.Text)

@@ -93,11 +93,10 @@ Partial Public Class Rutas
 
             Linea = objReader.ReadLine()
             Do Until Linea Is Nothing
-                ' Keeps the text up to and including the last semicolon. The line is treated as a
-                ' comment only when that text is exactly ";", that is, when its only semicolon is
-                ' the first character. So ";app=..." is skipped, while "x;app=..." or a line with
-                ' no semicolon is read.
-                nom = Mid(Linea, 1, InStrRev(Linea, ";", -1, CompareMethod.Text) + 0)
+                ' Keeps the first character after any leading blanks. The line is treated as a
+                ' comment only when that is ";". So ";app=..." is skipped, while "x;app=..." or a
+                ' line with no semicolon is read.
+                nom = Mid(Linea.TrimStart(), 1, 1)
                 If nom = ";" Then
                 Else
                     ' The match ignores case and can occur anywhere in the line, so a longer key
@@ -120,7 +119,7 @@ Partial Public Class Rutas
 
             Linea = objReader0.ReadLine()
             Do Until Linea Is Nothing
-                nom = Mid(Linea, 1, InStrRev(Linea, ";", -1, CompareMethod.Text) + 0)
+                nom = Mid(Linea.TrimStart(), 1, 1)
                 If nom = ";" Then
                 Else
                     Posicion = InStr(Linea, "content=", CompareMethod.Text)
@@ -136,7 +135,7 @@ Partial Public Class Rutas
 
             Linea = objReader1.ReadLine()
             Do Until Linea Is Nothing
-                nom = Mid(Linea, 1, InStrRev(Linea, ";", -1, CompareMethod.Text) + 0)
+                nom = Mid(Linea.TrimStart(), 1, 1)
                 If nom = ";" Then
                 Else
                     Posicion = InStr(Linea, "data=", CompareMethod.Text)
@@ -152,7 +151,7 @@ Partial Public Class Rutas
 
             Linea = objReader2.ReadLine()
             Do Until Linea Is Nothing
-                nom = Mid(Linea, 1, InStrRev(Linea, ";", -1, CompareMethod.Text) + 0)
+                nom = Mid(Linea.TrimStart(), 1, 1)
                 If nom = ";" Then
                 Else
                     Posicion = InStr(Linea, "sdcardpath=", CompareMethod.Text)
@@ -170,7 +169,7 @@ Partial Public Class Rutas
 
             Linea = objReader3.ReadLine()
             Do Until Linea Is Nothing
-                nom = Mid(Linea, 1, InStrRev(Linea, ";", -1, CompareMethod.Text) + 0)
+                nom = Mid(Linea.TrimStart(), 1, 1)
                 If nom = ";" Then
                 Else
                     Posicion = InStr(Linea, "kmlpoi=", CompareMethod.Text)
@@ -188,7 +187,7 @@ Partial Public Class Rutas
 
             Linea = objReader4.ReadLine()
             Do Until Linea Is Nothing
-                nom = Mid(Linea, 1, InStrRev(Linea, ";", -1, CompareMethod.Text) + 0)
+                nom = Mid(Linea.TrimStart(), 1, 1)
                 If nom = ";" Then
                 Else
                     Posicion = InStr(Linea, "kmlroute=", CompareMethod.Text)
@@ -204,7 +203,7 @@ Partial Public Class Rutas
 
             Linea = objReader5.ReadLine()
             Do Until Linea Is Nothing
-                nom = Mid(Linea, 1, InStrRev(Linea, ";", -1, CompareMethod.Text) + 0)
+                nom = Mid(Linea.TrimStart(), 1, 1)
                 If nom = ";" Then
                 Else
                     Posicion = InStr(Linea, "user_car=", CompareMethod.Text)
@@ -220,7 +219,7 @@ Partial Public Class Rutas
 
             Linea = objReader6.ReadLine()
             Do Until Linea Is Nothing
-                nom = Mid(Linea, 1, InStrRev(Linea, ";", -1, CompareMethod.Text) + 0)
+                nom = Mid(Linea.TrimStart(), 1, 1)
                 If nom = ";" Then
                 Else
                     Posicion = InStr(Linea, "tts_loq=", CompareMethod.Text)
@@ -236,7 +235,7 @@ Partial Public Class Rutas
 
             Linea = objReader7.ReadLine()
             Do Until Linea Is Nothing
-                nom = Mid(Linea, 1, InStrRev(Linea, ";", -1, CompareMethod.Text) + 0)
+                nom = Mid(Linea.TrimStart(), 1, 1)
                 If nom = ";" Then
                 Else
                     ' The unquoted 0 and the quoted "0" both tick the box. It is only ever set
@@ -253,7 +252,7 @@ Partial Public Class Rutas
 
             Linea = objReader8.ReadLine()
             Do Until Linea Is Nothing
-                nom = Mid(Linea, 1, InStrRev(Linea, ";", -1, CompareMethod.Text) + 0)
+                nom = Mid(Linea.TrimStart(), 1, 1)
                 If nom = ";" Then
                 Else
                     Posicion = InStr(Linea, "tts_nua_v5=", CompareMethod.Text)
@@ -269,7 +268,7 @@ Partial Public Class Rutas
 
             Linea = objReader9.ReadLine()
             Do Until Linea Is Nothing
-                nom = Mid(Linea, 1, InStrRev(Linea, ";", -1, CompareMethod.Text) + 0)
+                nom = Mid(Linea.TrimStart(), 1, 1)
                 If nom = ";" Then
                 Else
                     Posicion = InStr(Linea, "speedcam=", CompareMethod.Text)
@@ -285,7 +284,7 @@ Partial Public Class Rutas
 
             Linea = objReader10.ReadLine()
             Do Until Linea Is Nothing
-                nom = Mid(Linea, 1, InStrRev(Linea, ";", -1, CompareMethod.Text) + 0)
+                nom = Mid(Linea.TrimStart(), 1, 1)
                 If nom = ";" Then
                 Else
                     Posicion = InStr(Linea, "map=", CompareMethod.Text)
@@ -301,7 +300,7 @@ Partial Public Class Rutas
 
             Linea = objReader11.ReadLine()
             Do Until Linea Is Nothing
-                nom = Mid(Linea, 1, InStrRev(Linea, ";", -1, CompareMethod.Text) + 0)
+                nom = Mid(Linea.TrimStart(), 1, 1)
                 If nom = ";" Then
                 Else
                     Posicion = InStr(Linea, "buildings=", CompareMethod.Text)
@@ -328,7 +327,7 @@ Partial Public Class Rutas
 
             Linea = objReader12.ReadLine()
             Do Until Linea Is Nothing
-                nom = Mid(Linea, 1, InStrRev(Linea, ";", -1, CompareMethod.Text) + 0)
+                nom = Mid(Linea.TrimStart(), 1, 1)
                 If nom = ";" Then
                 Else
                     Posicion = InStr(Linea, "lang=", CompareMethod.Text)
@@ -344,7 +343,7 @@ Partial Public Class Rutas
 
             Linea = objReader13.ReadLine()
             Do Until Linea Is Nothing
-                nom = Mid(Linea, 1, InStrRev(Linea, ";", -1, CompareMethod.Text) + 0)
+                nom = Mid(Linea.TrimStart(), 1, 1)
                 If nom = ";" Then
                 Else
                     Posicion = InStr(Linea, "skin=", CompareMethod.Text)

@@ -198,12 +198,12 @@ Public Class TMC
         Do While Not Linea Is Nothing
             ' Los lee hasta el final
 
-            partecadena = Mid(Linea, 1, InStrRev(Linea, ";") + 0)
+            partecadena = Mid(Linea.TrimStart(), 1, 1)
 
-            ' A line counts as commented out only when its last ";" is also its first character.
-            ' For `;no_tmc="1"`, InStrRev gives 1 and partecadena is ";", so the line is skipped.
-            ' For `no_tmc="1" ; x`, partecadena is `no_tmc="1" ;`, so the line is still read. A
-            ' line with no ";" gives "" and is read. The same test is used in every block below.
+            ' A line counts as commented out only when its first character after any leading
+            ' blanks is ";". For `;no_tmc="1"`, partecadena is ";", so the line is skipped. For
+            ' `no_tmc="1" ; x`, partecadena is "n", so the line is still read. The same test is
+            ' used in every block below.
             If partecadena = ";" Then
             Else
                 ' The key is matched as a case-insensitive substring anywhere on the line. Leading
@@ -265,7 +265,7 @@ Public Class TMC
         Do While Not Linea Is Nothing
             ' Los lee hasta el final
 
-            partecadena = Mid(Linea, 1, InStrRev(Linea, ";") + 0)
+            partecadena = Mid(Linea.TrimStart(), 1, 1)
 
             If partecadena = ";" Then
             Else
@@ -310,7 +310,7 @@ Public Class TMC
         Do While Not Linea Is Nothing
             ' Los lee hasta el final
 
-            partecadena = Mid(Linea, 1, InStrRev(Linea, ";") + 0)
+            partecadena = Mid(Linea.TrimStart(), 1, 1)
 
             If partecadena = ";" Then
             Else
@@ -355,7 +355,7 @@ Public Class TMC
         Do While Not Linea Is Nothing
             ' Los lee hasta el final
 
-            partecadena = Mid(Linea, 1, InStrRev(Linea, ";") + 0)
+            partecadena = Mid(Linea.TrimStart(), 1, 1)
 
             If partecadena = ";" Then
             Else
@@ -400,7 +400,7 @@ Public Class TMC
         Do While Not Linea Is Nothing
             ' Los lee hasta el final
 
-            partecadena = Mid(Linea, 1, InStrRev(Linea, ";") + 0)
+            partecadena = Mid(Linea.TrimStart(), 1, 1)
 
             If partecadena = ";" Then
             Else
@@ -442,7 +442,7 @@ Public Class TMC
         Do While Not Linea Is Nothing
             ' Los lee hasta el final
 
-            partecadena = Mid(Linea, 1, InStrRev(Linea, ";") + 0)
+            partecadena = Mid(Linea.TrimStart(), 1, 1)
 
             If partecadena = ";" Then
             Else
@@ -483,7 +483,7 @@ Public Class TMC
         Do While Not Linea Is Nothing
             ' Los lee hasta el final
 
-            partecadena = Mid(Linea, 1, InStrRev(Linea, ";") + 0)
+            partecadena = Mid(Linea.TrimStart(), 1, 1)
 
             If partecadena = ";" Then
             Else
@@ -528,7 +528,7 @@ Public Class TMC
         Do While Not Linea Is Nothing
             ' Los lee hasta el final
 
-            partecadena = Mid(Linea, 1, InStrRev(Linea, ";") + 0)
+            partecadena = Mid(Linea.TrimStart(), 1, 1)
 
             If partecadena = ";" Then
             Else
@@ -571,7 +571,7 @@ Public Class TMC
         Do While Not Linea Is Nothing
             ' Los lee hasta el final
 
-            partecadena = Mid(Linea, 1, InStrRev(Linea, ";") + 0)
+            partecadena = Mid(Linea.TrimStart(), 1, 1)
 
             If partecadena = ";" Then
             Else
@@ -615,7 +615,7 @@ Public Class TMC
         Do While Not Linea Is Nothing
             ' Los lee hasta el final
 
-            partecadena = Mid(Linea, 1, InStrRev(Linea, ";") + 0)
+            partecadena = Mid(Linea.TrimStart(), 1, 1)
 
             If partecadena = ";" Then
             Else
@@ -681,7 +681,7 @@ Public Class TMC
                 Exit Do
             End If
 
-            partecadena = Mid(Linea, 1, InStrRev(Linea, ";") + 0)
+            partecadena = Mid(Linea.TrimStart(), 1, 1)
 
             If partecadena = ";" Then
             Else
@@ -752,7 +752,7 @@ Public Class TMC
                 Exit Do
             End If
 
-            partecadena = Mid(Linea, 1, InStrRev(Linea, ";") + 0)
+            partecadena = Mid(Linea.TrimStart(), 1, 1)
 
             If partecadena = ";" Then
             Else
@@ -810,7 +810,7 @@ Public Class TMC
                 Exit Do
             End If
 
-            partecadena = Mid(Linea, 1, InStrRev(Linea, ";") + 0)
+            partecadena = Mid(Linea.TrimStart(), 1, 1)
             If partecadena = ";" Then
             Else
                 Posicion = InStr(Linea, "source=", vbTextCompare)
@@ -850,7 +850,7 @@ Public Class TMC
         Do While Not Linea Is Nothing
             ' Los lee hasta el final
 
-            partecadena = Mid(Linea, 1, InStrRev(Linea, ";") + 0)
+            partecadena = Mid(Linea.TrimStart(), 1, 1)
 
             If partecadena = ";" Then
             Else
@@ -893,7 +893,7 @@ Public Class TMC
         Do While Not Linea Is Nothing
             ' Los lee hasta el final
 
-            partecadena = Mid(Linea, 1, InStrRev(Linea, ";") + 0)
+            partecadena = Mid(Linea.TrimStart(), 1, 1)
 
             If partecadena = ";" Then
             Else
@@ -936,7 +936,7 @@ Public Class TMC
         Do While Not Linea Is Nothing
             ' Los lee hasta el final
 
-            partecadena = Mid(Linea, 1, InStrRev(Linea, ";") + 0)
+            partecadena = Mid(Linea.TrimStart(), 1, 1)
 
             If partecadena = ";" Then
             Else
@@ -978,7 +978,7 @@ Public Class TMC
         Do While Not Linea Is Nothing
             ' Los lee hasta el final
 
-            partecadena = Mid(Linea, 1, InStrRev(Linea, ";") + 0)
+            partecadena = Mid(Linea.TrimStart(), 1, 1)
 
             If partecadena = ";" Then
             Else
@@ -1019,7 +1019,7 @@ Public Class TMC
         Do While Not Linea Is Nothing
             ' Los lee hasta el final
 
-            partecadena = Mid(Linea, 1, InStrRev(Linea, ";") + 0)
+            partecadena = Mid(Linea.TrimStart(), 1, 1)
 
             If partecadena = ";" Then
             Else
@@ -1061,7 +1061,7 @@ Public Class TMC
         Do While Not Linea Is Nothing
             ' Los lee hasta el final
 
-            partecadena = Mid(Linea, 1, InStrRev(Linea, ";") + 0)
+            partecadena = Mid(Linea.TrimStart(), 1, 1)
 
             If partecadena = ";" Then
             Else
@@ -1102,7 +1102,7 @@ Public Class TMC
         Do While Not Linea Is Nothing
             ' Los lee hasta el final
 
-            partecadena = Mid(Linea, 1, InStrRev(Linea, ";") + 0)
+            partecadena = Mid(Linea.TrimStart(), 1, 1)
 
             If partecadena = ";" Then
             Else
@@ -1164,7 +1164,7 @@ L0:
         Do While Not Linea Is Nothing
             ' Los lee hasta el final
 
-            partecadena = Mid(Linea, 1, InStrRev(Linea, ";") + 0)
+            partecadena = Mid(Linea.TrimStart(), 1, 1)
 
             If partecadena = ";" Then
             Else

@@ -67,10 +67,10 @@ Public Class TTS
         ' tts_buffer=
         Linea = FS.ReadLine()
         Do While Not Linea Is Nothing
-            ' A line counts as commented out only when its last semicolon is its first character.
-            ' ";tts_buffer=1" gives ";" and is skipped. "tts_buffer=1" gives "" because InStrRev
-            ' returns 0, so it is read.
-            Linea1 = Mid$(Linea, 1, InStrRev(Linea, ";"))
+            ' A line counts as commented out only when its first character after any leading
+            ' blanks is a semicolon. ";tts_buffer=1" gives ";" and is skipped. "tts_buffer=1"
+            ' gives "t", so it is read.
+            Linea1 = Mid$(Linea.TrimStart(), 1, 1)
             If Linea1 = ";" Then
                 'nada
             Else
@@ -103,7 +103,7 @@ Public Class TTS
 
         Linea = FS1.ReadLine()
         Do While Not Linea Is Nothing
-            Linea1 = Mid$(Linea, 1, InStrRev(Linea, ";"))
+            Linea1 = Mid$(Linea.TrimStart(), 1, 1)
             If Linea1 = ";" Then
                 'nada
             Else
@@ -137,7 +137,7 @@ Public Class TTS
 
         Linea = FS2.ReadLine()
         Do While Not Linea Is Nothing
-            Linea1 = Mid$(Linea, 1, InStrRev(Linea, ";"))
+            Linea1 = Mid$(Linea.TrimStart(), 1, 1)
             If Linea1 = ";" Then
                 'nada
             Else
@@ -161,7 +161,7 @@ Public Class TTS
 
         Linea = FS3.ReadLine()
         Do While Not Linea Is Nothing
-            Linea1 = Mid$(Linea, 1, InStrRev(Linea, ";"))
+            Linea1 = Mid$(Linea.TrimStart(), 1, 1)
             If Linea1 = ";" Then
                 'nada
             Else
@@ -197,7 +197,7 @@ Public Class TTS
 
         Linea = FS4.ReadLine()
         Do While Not Linea Is Nothing
-            Linea1 = Mid$(Linea, 1, InStrRev(Linea, ";"))
+            Linea1 = Mid$(Linea.TrimStart(), 1, 1)
             If Linea1 = ";" Then
                 'nada
             Else
@@ -229,7 +229,7 @@ Public Class TTS
 
         Linea = FS5.ReadLine()
         Do While Not Linea Is Nothing
-            Linea1 = Mid$(Linea, 1, InStrRev(Linea, ";"))
+            Linea1 = Mid$(Linea.TrimStart(), 1, 1)
             If Linea1 = ";" Then
                 'nada
             Else
@@ -261,7 +261,7 @@ Public Class TTS
 
         Linea = FS6.ReadLine()
         Do While Not Linea Is Nothing
-            Linea1 = Mid$(Linea, 1, InStrRev(Linea, ";"))
+            Linea1 = Mid$(Linea.TrimStart(), 1, 1)
             If Linea1 = ";" Then
                 'nada
             Else
@@ -293,7 +293,7 @@ Public Class TTS
 
         Linea = FS7.ReadLine()
         Do While Not Linea Is Nothing
-            Linea1 = Mid$(Linea, 1, InStrRev(Linea, ";"))
+            Linea1 = Mid$(Linea.TrimStart(), 1, 1)
             If Linea1 = ";" Then
                 'nada
             Else
@@ -325,7 +325,7 @@ Public Class TTS
 
         Linea = FS8.ReadLine()
         Do While Not Linea Is Nothing
-            Linea1 = Mid$(Linea, 1, InStrRev(Linea, ";"))
+            Linea1 = Mid$(Linea.TrimStart(), 1, 1)
             If Linea1 = ";" Then
                 'nada
             Else

@@ -519,13 +519,11 @@ Public Class _3D
         ' lines the last one wins.
         Linea = rutrabajolectura.ReadLine
         While Linea IsNot Nothing
-            ' Keeps the text up to and including the last semicolon, so SubCadena is exactly ";"
-            ' only when the line starts with ";" and has no other semicolon. Such a line counts as
-            ' commented out and is skipped. For example, ;fade_distance_for_car="55" gives ";" and
-            ' is skipped, while fade_distance_for_car="55" ;x gives everything through the ";" and
-            ' is read. A line with no semicolon gives "" and is read, and so is a line with a
-            ' space before its leading ";".
-            SubCadena = Mid(Linea, 1, InStrRev(Linea, ";", -1, 1) + 0)
+            ' Keeps the first character after any leading blanks, so SubCadena is ";" only when
+            ' the line starts with ";", spaces before it aside. Such a line counts as commented
+            ' out and is skipped. For example, ;fade_distance_for_car="55" gives ";" and is
+            ' skipped, while fade_distance_for_car="55" ;x gives "f" and is read.
+            SubCadena = Mid(Linea.TrimStart(), 1, 1)
             If SubCadena = ";" Then
             Else
                 Posicion = InStr(Linea, "fade_distance_for_car=", CompareMethod.Text)
@@ -559,7 +557,7 @@ Public Class _3D
         rutrabajolectura.Close()
         Linea = rutrabajolectura1.ReadLine
         While Linea IsNot Nothing
-            SubCadena = Mid(Linea, 1, InStrRev(Linea, ";", -1, 1) + 0)
+            SubCadena = Mid(Linea.TrimStart(), 1, 1)
             If SubCadena = ";" Then
             Else
                 Posicion = InStr(Linea, "fade_distance_for_guidance_arrow=", CompareMethod.Text)
@@ -580,7 +578,7 @@ Public Class _3D
         rutrabajolectura1.Close()
         Linea = rutrabajolectura10.ReadLine
         While Linea IsNot Nothing
-            SubCadena = Mid(Linea, 1, InStrRev(Linea, ";", -1, 1) + 0)
+            SubCadena = Mid(Linea.TrimStart(), 1, 1)
             If SubCadena = ";" Then
             Else
                 Posicion = InStr(Linea, "fade_overlap_tolerance=", CompareMethod.Text)
@@ -604,7 +602,7 @@ Public Class _3D
         rutrabajolectura10.Close()
         Linea = rutrabajolectura11.ReadLine
         While Linea IsNot Nothing
-            SubCadena = Mid(Linea, 1, InStrRev(Linea, ";", -1, 1) + 0)
+            SubCadena = Mid(Linea.TrimStart(), 1, 1)
             If SubCadena = ";" Then
             Else
                 Posicion = InStr(Linea, "show_guidance_strip=", CompareMethod.Text)
@@ -625,7 +623,7 @@ Public Class _3D
         rutrabajolectura11.Close()
         Linea = rutrabajolectura12.ReadLine
         While Linea IsNot Nothing
-            SubCadena = Mid(Linea, 1, InStrRev(Linea, ";", -1, 1) + 0)
+            SubCadena = Mid(Linea.TrimStart(), 1, 1)
             If SubCadena = ";" Then
             Else
                 Posicion = InStr(Linea, "show_guidance_arrows=", CompareMethod.Text)
@@ -646,7 +644,7 @@ Public Class _3D
         rutrabajolectura12.Close()
         Linea = rutrabajolectura13.ReadLine
         While Linea IsNot Nothing
-            SubCadena = Mid(Linea, 1, InStrRev(Linea, ";", -1, 1) + 0)
+            SubCadena = Mid(Linea.TrimStart(), 1, 1)
             If SubCadena = ";" Then
             Else
                 Posicion = InStr(Linea, "use_all_building_textures=", CompareMethod.Text)
@@ -667,7 +665,7 @@ Public Class _3D
         rutrabajolectura13.Close()
         Linea = rutrabajolectura14.ReadLine
         While Linea IsNot Nothing
-            SubCadena = Mid(Linea, 1, InStrRev(Linea, ";", -1, 1) + 0)
+            SubCadena = Mid(Linea.TrimStart(), 1, 1)
             If SubCadena = ";" Then
             Else
                 Posicion = InStr(Linea, "guidancestrip_stretch=", CompareMethod.Text)
@@ -688,7 +686,7 @@ Public Class _3D
         rutrabajolectura14.Close()
         Linea = rutrabajolectura15.ReadLine
         While Linea IsNot Nothing
-            SubCadena = Mid(Linea, 1, InStrRev(Linea, ";", -1, 1) + 0)
+            SubCadena = Mid(Linea.TrimStart(), 1, 1)
             If SubCadena = ";" Then
             Else
                 Posicion = InStr(Linea, "guidancearrow_zoomfactor=", CompareMethod.Text)
@@ -709,7 +707,7 @@ Public Class _3D
         rutrabajolectura15.Close()
         Linea = rutrabajolectura16.ReadLine
         While Linea IsNot Nothing
-            SubCadena = Mid(Linea, 1, InStrRev(Linea, ";", -1, 1) + 0)
+            SubCadena = Mid(Linea.TrimStart(), 1, 1)
             If SubCadena = ";" Then
             Else
                 Posicion = InStr(Linea, "guidancearrow_first_alpha=", CompareMethod.Text)
@@ -730,7 +728,7 @@ Public Class _3D
         rutrabajolectura16.Close()
         Linea = rutrabajolectura17.ReadLine
         While Linea IsNot Nothing
-            SubCadena = Mid(Linea, 1, InStrRev(Linea, ";", -1, 1) + 0)
+            SubCadena = Mid(Linea.TrimStart(), 1, 1)
             If SubCadena = ";" Then
             Else
                 Posicion = InStr(Linea, "guidancearrow_second_alpha=", CompareMethod.Text)
@@ -752,7 +750,7 @@ Public Class _3D
 
         Linea = rutrabajolectura2.ReadLine
         While Linea IsNot Nothing
-            SubCadena = Mid(Linea, 1, InStrRev(Linea, ";", -1, 1) + 0)
+            SubCadena = Mid(Linea.TrimStart(), 1, 1)
             If SubCadena = ";" Then
             Else
                 Posicion = InStr(Linea, "render_buildings_as_shapes=", CompareMethod.Text)
@@ -773,7 +771,7 @@ Public Class _3D
         rutrabajolectura2.Close()
         Linea = rutrabajolectura3.ReadLine
         While Linea IsNot Nothing
-            SubCadena = Mid(Linea, 1, InStrRev(Linea, ";", -1, 1) + 0)
+            SubCadena = Mid(Linea.TrimStart(), 1, 1)
             If SubCadena = ";" Then
             Else
                 Posicion = InStr(Linea, "max_pois_on_horizont=", CompareMethod.Text)
@@ -794,7 +792,7 @@ Public Class _3D
         rutrabajolectura3.Close()
         Linea = rutrabajolectura4.ReadLine
         While Linea IsNot Nothing
-            SubCadena = Mid(Linea, 1, InStrRev(Linea, ";", -1, 1) + 0)
+            SubCadena = Mid(Linea.TrimStart(), 1, 1)
             If SubCadena = ";" Then
             Else
                 Posicion = InStr(Linea, "max_pois=", CompareMethod.Text)
@@ -815,7 +813,7 @@ Public Class _3D
         rutrabajolectura4.Close()
         Linea = rutrabajolectura5.ReadLine
         While Linea IsNot Nothing
-            SubCadena = Mid(Linea, 1, InStrRev(Linea, ";", -1, 1) + 0)
+            SubCadena = Mid(Linea.TrimStart(), 1, 1)
             If SubCadena = ";" Then
             Else
                 Posicion = InStr(Linea, "landmark_min_brightness=", CompareMethod.Text)
@@ -836,7 +834,7 @@ Public Class _3D
         rutrabajolectura5.Close()
         Linea = rutrabajolectura6.ReadLine
         While Linea IsNot Nothing
-            SubCadena = Mid(Linea, 1, InStrRev(Linea, ";", -1, 1) + 0)
+            SubCadena = Mid(Linea.TrimStart(), 1, 1)
             If SubCadena = ";" Then
             Else
                 Posicion = InStr(Linea, "planned_route_visible_behind_mountains=", CompareMethod.Text)
@@ -857,7 +855,7 @@ Public Class _3D
         rutrabajolectura6.Close()
         Linea = rutrabajolectura7.ReadLine
         While Linea IsNot Nothing
-            SubCadena = Mid(Linea, 1, InStrRev(Linea, ";", -1, 1) + 0)
+            SubCadena = Mid(Linea.TrimStart(), 1, 1)
             If SubCadena = ";" Then
             Else
                 Posicion = InStr(Linea, "fade_around_cursor=", CompareMethod.Text)
@@ -878,7 +876,7 @@ Public Class _3D
         rutrabajolectura7.Close()
         Linea = rutrabajolectura8.ReadLine
         While Linea IsNot Nothing
-            SubCadena = Mid(Linea, 1, InStrRev(Linea, ";", -1, 1) + 0)
+            SubCadena = Mid(Linea.TrimStart(), 1, 1)
             If SubCadena = ";" Then
             Else
                 ' "pois=" is also found inside "max_pois=" lines, so a live max_pois line reaches
