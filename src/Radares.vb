@@ -1748,10 +1748,10 @@ alli:
             If Posicion Then
                 Posicion2 = InStr(Linea1, ";warn_distances=", CompareMethod.Text)
                 ' The rewrite and the message happen only when the key is active and no commented
-                ' form exists anywhere in the file. Replace then comments out every occurrence
-                ' spelled exactly 'warn_distances='.
+                ' form exists anywhere in the file. Replace then comments out every occurrence of
+                ' 'warn_distances=', in any letter case.
                 If Posicion2 = 0 Then
-                    Linea1 = Linea1.Replace("warn_distances=", ";warn_distances=")
+                    Linea1 = Replace(Linea1, "warn_distances=", ";warn_distances=", , , CompareMethod.Text)
                     If Idioma = 5 Then
                         MsgBox("Las instrucciones ""Distancia mínima de aviso del radar"" y ""Máxima búsqueda anticipada del radar"" son incompatibles con la instrucción ""Avisar a las siguientes distancias"" del apartado ""Advertencias""." & vbCrLf & vbCrLf & "Esta opción ha sido desmarcada en la sección ""Advertencias""", vbInformation, Nothing)
                     End If

@@ -52,7 +52,7 @@ Partial Public Class Radares31
 						' option off without losing its value. Replace acts on every occurrence,
 						' so a key that appears twice gets the prefix on both. For example,
 						' "warn_distances=100" becomes ";warn_distances=100".
-						Linea = Linea.Replace("warn_distances=", ";warn_distances=")
+						Linea = Replace(Linea, "warn_distances=", ";warn_distances=", , , CompareMethod.Text)
 						' Idioma is a String, so each comparison converts it to a number. A first
 						' line in the language file that is not numeric makes this comparison
 						' fail.
