@@ -6,7 +6,7 @@ Public Class CarpetasMapaTests
     <Fact>
     Sub MapaEnInglesCargaAplicaUnPresetYEscribeMapYSwitchmap()
         Limpiar("0")
-        Escribir("sys.tmp", "[map]", "3d_zfar_horizon_ratio=""150""")
+        Escribir("sys.tmp", "[map]", "3d_zfar_horizon_ratio=""150""", "  ;3d_zfar_horizon_ratio=""90"" ;viejo")
         Dim f = Abrir(New Mapa())
         Assert.Equal({"Map", "Show more sky", "OK", "Yes", "No"}, {f.Text, f.CheckBox25.Text, f.Button2.Text, f.CheckBox22.Text, f.CheckBox22n.Text})
         Assert.Equal("150", f.ComboBox2.Text)
@@ -75,9 +75,9 @@ Public Class CarpetasMapaTests
     <Fact>
     Sub IniciandoSinColorEnSysTmpEmpiezaEnAzulMarino()
         Limpiar()
-        Escribir("sys.tmp", "[loading]", "show_progressbar=""1""")
+        Escribir("sys.tmp", "[loading]", "show_progressbar=""1""", "[device]", "type=asus")
         Dim f = Abrir(New Iniciando())
-        Assert.Equal({"Azul marino", ""}, {f.ComboBox3.Text, f.Label1.Text})
+        Assert.Equal({"Azul marino", "", "asus"}, {f.ComboBox3.Text, f.Label1.Text, f.ComboBox8.Text})
         f.CheckBox3.Checked = True
         ConVentanas(Sub() f.Button2.PerformClick(), AddressOf Aceptar)
         Assert.Contains("text_fontcolor=""x0000FF""", File.ReadAllLines(Tmp("loading.tmp")))

@@ -21,7 +21,7 @@ Public Class DialogosTests
     <Fact>
     Sub GpsEscribeGps()
         Limpiar()
-        Escribir("sys.tmp", "[gps]", "port=""3""", "baud=""4800""")
+        Escribir("sys.tmp", "[gps]", ";port=""7"" ;viejo", "port=""3""", "baud=""4800""")
         Dim f = Abrir(New GPS())
         Assert.Equal({"3", "4800"}, {f.ComboBox1.Text, f.ComboBox2.Text})
         f.ComboBox1.Text = "5"
@@ -41,6 +41,16 @@ Public Class DialogosTests
         ConVentanas(Sub() f.Button2.PerformClick(), AddressOf Aceptar)
         Assert.Contains("speedcam_warning=""1""", File.ReadAllLines(Tmp("warning.tmp")))
         Assert.Contains("show_cat0=""1""", File.ReadAllLines(Tmp("warning.driveralert.settings.tmp")))
+    End Sub
+
+    <Fact>
+    Sub AdvertenciasConUnSoloAvisoDeDistanciaLoMantieneActivo()
+        Limpiar()
+        Escribir("sys.tmp", "[warning]", "warn_distances=""90:500""")
+        Dim f = Abrir(New Advertencias())
+        Assert.True(f.CheckBox16.Checked)
+        ConVentanas(Sub() f.Button2.PerformClick(), AddressOf Aceptar)
+        Assert.Contains(File.ReadAllLines(Tmp("warning.tmp")), Function(l) l.StartsWith("warn_distances=") AndAlso l.Contains(",90:500,"))
     End Sub
 
     <Fact>
@@ -86,18 +96,21 @@ Public Class DialogosTests
     <Fact>
     Sub TresDAbreOtrosEfectosYCadaUnoEscribeSusFragmentos()
         Limpiar()
-        Escribir("sys.tmp", "[3d]", "fade_distance_for_car=""300""", "[3d_config]", "roadsign_font_size=""12""")
+        Escribir("sys.tmp", "[3d]", "fade_distance_for_car=""300""", "[3d_config]", "roadsign_font_size=""12""", "[3dcar]", "mortscript=\SD\car.mscr")
         Dim f = Abrir(New _3D())
         Assert.Equal("300", f.ComboBox9.Text)
+        Dim mortscript As String = Nothing
         Dim otros = ConVentanas(Sub() f.Button3.PerformClick(),
                                 Sub(v)
                                     Dim o = CType(v, Otros3D)
                                     Assert.Equal("12", o.ComboBox4.Text)
+                                    mortscript = o.ComboBox2.Text
                                     o.ComboBox4.Text = "14"
                                     o.ComboBox1.Text = "\SD\cars"
                                     o.Button2.PerformClick()
                                 End Sub)
         Assert.IsType(Of Otros3D)(otros.Single())
+        Assert.Equal("\SD\car.mscr", mortscript)
         f.ComboBox9.Text = "400"
         f.Button2.PerformClick()
         ' Named as Crear Sys.txt looks for it, letter case included.
