@@ -29,9 +29,9 @@ Partial Public Class Form1
         End If
         ' The first line of the session file is sent as the sesc value of the logout URL.
         Dim sr As New IO.StreamReader(sesc)
-        chichorro = sr.ReadLine
+        valorsesc = sr.ReadLine
         sr.Close()
-        Me.WebBrowser1.Navigate("http://www.forum.example/panel/index.php?action=logout;sesc=" & chichorro)
+        Me.WebBrowser1.Navigate("http://www.forum.example/panel/index.php?action=logout;sesc=" & valorsesc)
         ' The session file is deleted only after its value has been read into the URL.
         If File.Exists(sesc) Then File.Delete(sesc)
         ' This path does not call Application.Exit, so the form stays open after the handler

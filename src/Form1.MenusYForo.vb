@@ -607,9 +607,9 @@ Partial Public Class Form1
             Dim txt As System.IO.StreamReader
 
             txt = New System.IO.StreamReader(sesc)
-            chichorro = txt.ReadLine
+            valorsesc = txt.ReadLine
             txt.Close()
-            WebBrowser1.Navigate("http://www.foro.example/obnorio/index.php?action=logout;sesc=" & chichorro)
+            WebBrowser1.Navigate("http://www.foro.example/obnorio/index.php?action=logout;sesc=" & valorsesc)
 
 
 
@@ -626,7 +626,7 @@ Partial Public Class Form1
 
     Private Sub WebBrowser1_Navigated() Handles WebBrowser1.DocumentCompleted
         If cerrando = 1 Then
-            WebBrowser3.Navigate("http://www.foro.example/obnorio/index.php?action=logout;sesc=" & chichorro)
+            WebBrowser3.Navigate("http://www.foro.example/obnorio/index.php?action=logout;sesc=" & valorsesc)
         End If
     End Sub
     Private Sub WebBrowser3_Navigated() Handles WebBrowser3.DocumentCompleted

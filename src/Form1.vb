@@ -83,7 +83,7 @@ Partial Public Class Form1
     ''' Holds the string "0", not a number.
     ''' </summary>
     Dim cerrando As String = 0
-    Dim chichorro As String
+    Dim valorsesc As String
 
     Public Sub New()
         InitializeComponent()

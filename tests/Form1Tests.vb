@@ -179,7 +179,7 @@ Public Class Form1Tests
                    Dim f = Abrir(New Form1())
                    f.Button21.PerformClick()
                    Assert.False(File.Exists(Temp("sesc.tmp")))
-                   Assert.Equal("token", GetType(Form1).GetField("chichorro", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f))
+                   Assert.Equal("token", GetType(Form1).GetField("valorsesc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f))
                    ' The forum's pages cannot load here: their completion is raised as the browser would.
                    For Each navegador In {f.WebBrowser1, f.WebBrowser3}
                        Assert.False(f.IsDisposed)
