@@ -350,15 +350,14 @@ Public Class Advertencias
                                     If Idioma = 1 Then MsgBox("Détecté un avertissement de vitesse sans donner km/h et ce donnée n'est pas pris en charge par SysConfigurator." & vbCrLf & "Ces données seront perdues.", MsgBoxStyle.Exclamation, "Rapports SysConfigurator")
                                 End If
                         End Select
+                        ' CheckBox16 is ticked on every pass, so a value holding a single pair,
+                        ' such as "90:500", also ticks it.
+                        CheckBox16.Checked = True
                         Posicion2 = InStr(Linea, ",", vbTextCompare)
                         If Posicion2 = 0 Then
-                            CheckBox16.Checked = True
                             Exit Do
                         Else
                             Linea = Mid(Linea, 1, InStrRev(Linea, ",", , CompareMethod.Text) - 1)
-                            ' CheckBox16 is ticked on every pass, so a value holding a single
-                            ' pair, such as "90:500", also ticks it.
-                            CheckBox16.Checked = True
                         End If
                     Loop
                 End If

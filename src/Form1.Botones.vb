@@ -12,7 +12,7 @@ Partial Public Class Form1
             f.ShowDialog()
         End If
 
-        ' Codes 0 and 2 share a branch here and in most other handlers.
+        ' Codes 0 and 2 share a branch here and in every other handler.
         If Idioma = 0 Or Idioma = 2 Then
             Dim f As New [_3D]()
             f.ShowDialog()
@@ -233,7 +233,6 @@ Partial Public Class Form1
             f.ShowDialog()
         End If
 
-        ' Codes 0 and 2 share a branch here, as in the other handlers.
         If Idioma = 0 Or Idioma = 2 Then
             Dim f As New Iniciando()
             f.ShowDialog()
